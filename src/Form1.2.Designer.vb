@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Friend WithEvents frequency As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Option3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Option2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Option1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Check1 As System.Windows.Forms.CheckBox
+    Friend WithEvents WallpaperDataSet As WallPaper.wallpaperDataSet
+    Friend WithEvents PaperdataBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PaperdataTableAdapter As WallPaper.wallpaperDataSetTableAdapters.paperdataTableAdapter
+    Friend WithEvents SetsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SetsTableAdapter As WallPaper.wallpaperDataSetTableAdapters.setsTableAdapter
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Seq As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Wallpapername As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Wallpaperpath As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Filedate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Filesize As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Randomsort As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Setnumber As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents SetsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeCurrentSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripComboBox1 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents WallpaperToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddWallpaperToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveWallpaperToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeCurrentWallpaperToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PropertiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlankWallpaperToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CheckWallpapersAreOnHDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RandomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageModifiedDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WallpaperFilenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnsortedDbOrderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DescendingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
