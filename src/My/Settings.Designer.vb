@@ -47,7 +47,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\wallpaper.mdb")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=|DataDirectory|wallpaper.db")>  _
         Public ReadOnly Property wallpaperConnectionString() As String
             Get
                 Return CType(Me("wallpaperConnectionString"),String)
@@ -69,12 +69,12 @@ Namespace My
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
-        Public Property CurrentSEQ() As Integer
+        Public Property CurrentSeq() As Integer
             Get
-                Return CType(Me("CurrentSEQ"),Integer)
+                Return CType(Me("CurrentSeq"),Integer)
             End Get
             Set
-                Me("CurrentSEQ") = value
+                Me("CurrentSeq") = value
             End Set
         End Property
         
@@ -152,7 +152,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Wallpapername")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("wallpapername")>  _
         Public Property SortedColumnName() As String
             Get
                 Return CType(Me("SortedColumnName"),String)
@@ -171,6 +171,18 @@ Namespace My
             End Get
             Set
                 Me("SortedColumnDirection") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property Descend() As Boolean
+            Get
+                Return CType(Me("Descend"),Boolean)
+            End Get
+            Set
+                Me("Descend") = value
             End Set
         End Property
     End Class
