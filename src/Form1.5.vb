@@ -32,7 +32,7 @@ Partial Public Class Form1
             Dim l As Integer
             Dim Size1 As Object
             Dim Result1 As Object
-            l = InStrRev(Path, "\", , vbTextCompare)
+            l = InStrRev(Path, IO.Path.DirectorySeparatorChar, , vbTextCompare)
             FileNoPath = Mid(Path, l + 1)
             ' The duplicate test is by file name only and reports through the DupCheckResult
             ' field, so it must be read right after this call.
@@ -43,7 +43,7 @@ Partial Public Class Form1
                 Dim iRow As DataRow
                 Result1 = CreateObject("Scripting.FileSystemObject")
                 Size1 = Result1.GetFile(Path)
-                l = InStrRev(Path, "\", , vbTextCompare)
+                l = InStrRev(Path, IO.Path.DirectorySeparatorChar, , vbTextCompare)
                 My.MySettings.Default("LastPath") = Strings.Left(Path, l - 1)
                 My.MySettings.Default.Save()
                 My.MySettings.Default.Reload()
@@ -91,7 +91,7 @@ Partial Public Class Form1
         Try
             ' Wrapped because the grid may have no current cell; any failure just leaves the
             ' status text unchanged.
-            ToolStripStatusLabel1.Text = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value & "   " & Format(DataGridView1.Item("filesize", DataGridView1.CurrentCell.RowIndex).Value, "#,###Kb") & "   " & DataGridView1.Item("filedate", DataGridView1.CurrentCell.RowIndex).Value
+            ToolStripStatusLabel1.Text = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value & "   " & Format(DataGridView1.Item("filesize", DataGridView1.CurrentCell.RowIndex).Value, "#,###Kb") & "   " & DataGridView1.Item("filedate", DataGridView1.CurrentCell.RowIndex).Value
         Catch ex As System.Exception
         End Try
     End Sub
@@ -101,21 +101,22 @@ Partial Public Class Form1
             Exit Sub
         End If
         removedeletedialog.ShowDialog()
-        ' Cancel aborts. "No" also sends the files to the Recycle Bin before the rows are removed;
-        ' any other result removes the rows and leaves the files on disk.
-        If DialogResult.ToString = "Cancel" Then
+        ' Cancel aborts. "No" also sends the files to the Recycle Bin (where there is none, deletes
+        ' them) before the rows are removed; any other result removes the rows and leaves the files
+        ' on disk.
+        If removedeletedialog.DialogResult.ToString = "Cancel" Then
             Exit Sub
         End If
-        If DialogResult.ToString = "No" Then
+        If removedeletedialog.DialogResult.ToString = "No" Then
             For Each row As DataGridViewRow In Me.DataGridView1.SelectedRows
                 Try
-                    My.Computer.FileSystem.DeleteFile( _
-                    row.Cells("wallpaperpath").Value & "\" _
+                    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile( _
+                    row.Cells("wallpaperpath").Value & IO.Path.DirectorySeparatorChar _
                     & row.Cells("wallpapername").Value, _
                     FileIO.UIOption.OnlyErrorDialogs, _
                     FileIO.RecycleOption.SendToRecycleBin)
                 Catch
-                    MsgBox("File " & row.Cells("wallpaperpath").Value & "\" & row.Cells("wallpapername").Value & " not found.", MsgBoxStyle.Exclamation, "Missing MP3...")
+                    MsgBox("File " & row.Cells("wallpaperpath").Value & IO.Path.DirectorySeparatorChar & row.Cells("wallpapername").Value & " not found.", MsgBoxStyle.Exclamation, "Missing MP3...")
                 End Try
             Next row
         End If
@@ -133,8 +134,8 @@ Partial Public Class Form1
         If DataGridView1.RowCount = 0 Then
             Exit Sub
         End If
-        ' Builds the full path the same way rows are stored: folder, "\", file name.
-        Paper_Path = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
+        ' Builds the full path the same way rows are stored: folder, the directory separator, file name.
+        Paper_Path = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
         Props()
     End Sub
 
@@ -445,7 +446,7 @@ proceed:
     Private Sub PreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviewToolStripMenuItem.Click
         Try
             ' With no current cell the preview gets "useblank" instead of a file path.
-            Paper_Path = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
+            Paper_Path = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
         Catch
             Paper_Path = "useblank"
         End Try
