@@ -63,9 +63,9 @@ Partial Public Class Form1
         Dim objshell As Object
         Dim wallpaperfile As Object
 
-        ' Only the file name after the last backslash is checked for duplicates, so the same name
+        ' Only the file name after the last directory separator is checked for duplicates, so the same name
         ' from another folder is rejected.
-        xp = InStrRev(dropfile, "\", -1, CompareMethod.Text)
+        xp = InStrRev(dropfile, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
         FileNoPath = Mid(dropfile, xp + 1)
         Check4Duplicates(FileNoPath)
         If DupCheckResult = True Then
@@ -73,7 +73,7 @@ Partial Public Class Form1
         Else
             objshell = CreateObject("Scripting.FileSystemObject")
             wallpaperfile = objshell.GetFile(dropfile)
-            xp = InStrRev(dropfile, "\", -1, CompareMethod.Text)
+            xp = InStrRev(dropfile, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
             ' LastPath must be saved before the row is built, because wallpaperpath is read back
             ' from this setting.
             My.Settings("LastPath") = Strings.Left(dropfile, xp - 1)
@@ -152,11 +152,11 @@ Partial Public Class Form1
 #Region "Checking File Valid and Setting Wallpaper"
 
     Private Sub ProcessDialogFilename()
-        CheckFileValid(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
-        Dim ThisFile As String = LCase(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
+        CheckFileValid(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
+        Dim ThisFile As String = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
         ' Only the last three characters are compared, so ".jpeg" files go straight to
         ' SetWallpaper.
-        Dim ThisExt As String = Strings.Right(ThisFile, 3)
+        Dim ThisExt As String = LCase(Strings.Right(ThisFile, 3))
         If ThisExt = "jpg" Then
             Dim ConvertImage As New Bitmap(ThisFile)
             ' Every JPG overwrites the same temporary BMP before it is set.

@@ -11,7 +11,7 @@ Partial Public Class Form1
 
         If Me.Visible = False Then
             Dim OImage As System.Drawing.Image
-            OImage = System.Drawing.Image.FromFile(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
+            OImage = System.Drawing.Image.FromFile(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
             ImageWidth = OImage.Width
         End If
 
@@ -261,7 +261,7 @@ L99:
                     End If
                     Application.DoEvents()
 
-                    file = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
+                    file = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
 
                     GoTo L99
                 End If
@@ -434,9 +434,9 @@ L99:
     End Sub
     Private Sub SaveSortOrder()
 
-        ' An unsorted grid is saved as sorted by Wallpapername.
+        ' An unsorted grid is saved as sorted by wallpapername.
         If DataGridView1.SortedColumn Is Nothing OrElse DataGridView1.SortedColumn.Name = vbNullString Then
-            My.Settings("SortedColumnName") = "Wallpapername"
+            My.Settings("SortedColumnName") = "wallpapername"
         Else
             My.Settings("SortedColumnName") = DataGridView1.SortedColumn.Name
         End If
@@ -551,21 +551,21 @@ L99:
             ' Name match is case-sensitive; if nothing matches, no sort is applied.
             If mcolumn.Name = My.Settings("SortedColumnName") Then
                 DataGridView1.Sort(mcolumn, My.Settings("SortedColumnDirection"))
-                If mcolumn.Name = "Filedate" Then ImageModifiedDateToolStripMenuItem.Checked = True
-                If mcolumn.Name = "Wallpapername" Then WallpaperFilenameToolStripMenuItem.Checked = True
-                If mcolumn.Name = "Filesize" Then FileSizeToolStripMenuItem.Checked = True
-                If mcolumn.Name = "Randomsort" Then RandomToolStripMenuItem.Checked = True
-                If mcolumn.Name = "Seq" Then UnsortedDbOrderToolStripMenuItem.Checked = True
+                If mcolumn.Name = "filedate" Then ImageModifiedDateToolStripMenuItem.Checked = True
+                If mcolumn.Name = "wallpapername" Then WallpaperFilenameToolStripMenuItem.Checked = True
+                If mcolumn.Name = "filesize" Then FileSizeToolStripMenuItem.Checked = True
+                If mcolumn.Name = "randomsort" Then RandomToolStripMenuItem.Checked = True
+                If mcolumn.Name = "seq" Then UnsortedDbOrderToolStripMenuItem.Checked = True
 
                 ' The two menus hold the same choices and are kept in step.
                 If My.Settings("SortedColumnDirection") = 0 Then DescendingToolStripMenuItem.Checked = False
                 If My.Settings("SortedColumnDirection") = 1 Then DescendingToolStripMenuItem.Checked = True
 
-                If mcolumn.Name = "Filedate" Then ImageModifiedDateToolStripMenuItem1.Checked = True
-                If mcolumn.Name = "Wallpapername" Then FilenameToolStripMenuItem.Checked = True
-                If mcolumn.Name = "Filesize" Then FileSizeToolStripMenuItem1.Checked = True
-                If mcolumn.Name = "Randomsort" Then RandomToolStripMenuItem1.Checked = True
-                If mcolumn.Name = "Seq" Then UnsortedDbOrderToolStripMenuItem1.Checked = True
+                If mcolumn.Name = "filedate" Then ImageModifiedDateToolStripMenuItem1.Checked = True
+                If mcolumn.Name = "wallpapername" Then FilenameToolStripMenuItem.Checked = True
+                If mcolumn.Name = "filesize" Then FileSizeToolStripMenuItem1.Checked = True
+                If mcolumn.Name = "randomsort" Then RandomToolStripMenuItem1.Checked = True
+                If mcolumn.Name = "seq" Then UnsortedDbOrderToolStripMenuItem1.Checked = True
 
                 If My.Settings("SortedColumnDirection") = 0 Then DecendToolStripMenuItem.Checked = False
                 If My.Settings("SortedColumnDirection") = 1 Then DecendToolStripMenuItem.Checked = True

@@ -249,7 +249,7 @@ Partial Public Class Form1
         Try
             ' On a grid with no current cell this throws and the label is left as it was. For
             ' example, 1234 formats as "1,234Kb", while 0 shows just "Kb".
-            ToolStripStatusLabel1.Text = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value & "   " & Format(DataGridView1.Item("filesize", DataGridView1.CurrentCell.RowIndex).Value, "#,###Kb") & "   " & DataGridView1.Item("filedate", DataGridView1.CurrentCell.RowIndex).Value
+            ToolStripStatusLabel1.Text = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value & "   " & Format(DataGridView1.Item("filesize", DataGridView1.CurrentCell.RowIndex).Value, "#,###Kb") & "   " & DataGridView1.Item("filedate", DataGridView1.CurrentCell.RowIndex).Value
         Catch
         End Try
     End Sub
@@ -299,7 +299,7 @@ Partial Public Class Form1
                 MsgBox(dragndropaddedcnt & " wallpapers added to manager.", MsgBoxStyle.Information, "Drag n Drop")
             End If
             Try
-                ToolStripStatusLabel1.Text = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value & "   " & Format(DataGridView1.Item("filesize", DataGridView1.CurrentCell.RowIndex).Value, "#,###Kb") & "   " & DataGridView1.Item("filedate", DataGridView1.CurrentCell.RowIndex).Value
+                ToolStripStatusLabel1.Text = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value & "   " & Format(DataGridView1.Item("filesize", DataGridView1.CurrentCell.RowIndex).Value, "#,###Kb") & "   " & DataGridView1.Item("filedate", DataGridView1.CurrentCell.RowIndex).Value
             Catch
             End Try
         End If
@@ -338,7 +338,7 @@ Partial Public Class Form1
         Try
             ' "useblank" is stored when there is no current row, and it is what Form2 or Props
             ' then receive.
-            Paper_Path = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
+            Paper_Path = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
         Catch
             Paper_Path = "useblank"
         End Try
@@ -370,13 +370,13 @@ Partial Public Class Form1
         End If
 
         If MyCancelEvents = True Then Exit Sub
-        CheckFileValid(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
+        CheckFileValid(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
         ' A file that fails the check skips drawing and falls through to paint the blank picture
         ' instead.
         If MyCancelEvents = True Then GoTo problems 'invalid wallpaper, cancel paint
 
         Try
-            myImage = System.Drawing.Image.FromFile(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
+            myImage = System.Drawing.Image.FromFile(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
         Catch
             Exit Sub
         End Try
@@ -389,7 +389,7 @@ Partial Public Class Form1
         ' Image.FromFile keeps the file open until the image is disposed. The size and resolution
         ' are read before this call for that reason.
         myImage.Dispose()
-        DoShape(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & "\" & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
+        DoShape(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
         ' The row index is zero-based, so 1 is added, giving for example "Wallpaper 1 of 40".
         Label1.Text = "Wallpaper " & DataGridView1.CurrentCell.RowIndex + 1 & " of " & DataGridView1.RowCount & " (" & PercFlag & ")"
 

@@ -303,7 +303,7 @@ Partial Class Form1
         '
         Me.Seq.DataPropertyName = "seq"
         Me.Seq.HeaderText = "seq"
-        Me.Seq.Name = "Seq"
+        Me.Seq.Name = "seq"
         Me.Seq.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
         Me.Seq.Visible = False
         '
@@ -311,7 +311,7 @@ Partial Class Form1
         '
         Me.Wallpapername.DataPropertyName = "wallpapername"
         Me.Wallpapername.HeaderText = "wallpapername"
-        Me.Wallpapername.Name = "Wallpapername"
+        Me.Wallpapername.Name = "wallpapername"
         Me.Wallpapername.ReadOnly = True
         Me.Wallpapername.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Wallpapername.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
@@ -321,7 +321,7 @@ Partial Class Form1
         '
         Me.Wallpaperpath.DataPropertyName = "wallpaperpath"
         Me.Wallpaperpath.HeaderText = "wallpaperpath"
-        Me.Wallpaperpath.Name = "Wallpaperpath"
+        Me.Wallpaperpath.Name = "wallpaperpath"
         Me.Wallpaperpath.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
         Me.Wallpaperpath.Visible = False
         '
@@ -329,7 +329,7 @@ Partial Class Form1
         '
         Me.Filedate.DataPropertyName = "filedate"
         Me.Filedate.HeaderText = "filedate"
-        Me.Filedate.Name = "Filedate"
+        Me.Filedate.Name = "filedate"
         Me.Filedate.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
         Me.Filedate.Visible = False
         '
@@ -337,7 +337,7 @@ Partial Class Form1
         '
         Me.Filesize.DataPropertyName = "filesize"
         Me.Filesize.HeaderText = "filesize"
-        Me.Filesize.Name = "Filesize"
+        Me.Filesize.Name = "filesize"
         Me.Filesize.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
         Me.Filesize.Visible = False
         '
@@ -345,7 +345,7 @@ Partial Class Form1
         '
         Me.Randomsort.DataPropertyName = "randomsort"
         Me.Randomsort.HeaderText = "randomsort"
-        Me.Randomsort.Name = "Randomsort"
+        Me.Randomsort.Name = "randomsort"
         Me.Randomsort.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
         Me.Randomsort.Visible = False
         '
@@ -353,7 +353,7 @@ Partial Class Form1
         '
         Me.Setnumber.DataPropertyName = "setnumber"
         Me.Setnumber.HeaderText = "setnumber"
-        Me.Setnumber.Name = "Setnumber"
+        Me.Setnumber.Name = "setnumber"
         Me.Setnumber.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
         Me.Setnumber.Visible = False
         '

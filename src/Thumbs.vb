@@ -134,10 +134,10 @@ Public Class thumbs
                 If (Me.Height - (.Height + 30)) <= currtop Then Exit For
                 .Top = currtop : .Left = currnum
                 Try
-                    .Image = Image.FromFile(view.Item("wallpaperpath", i).Value & "\" & view.Item("wallpapername", i).Value)
+                    .Image = Image.FromFile(view.Item("wallpaperpath", i).Value & IO.Path.DirectorySeparatorChar & view.Item("wallpapername", i).Value)
                     ' AccessibleName carries the full path to Pic_MouseDown; it is left unset when
                     ' the file can't be loaded.
-                    .AccessibleName = view.Item("wallpaperpath", i).Value & "\" & view.Item("wallpapername", i).Value
+                    .AccessibleName = view.Item("wallpaperpath", i).Value & IO.Path.DirectorySeparatorChar & view.Item("wallpapername", i).Value
                 Catch
                     .Image = My.Resources.blank
                 End Try
@@ -157,7 +157,7 @@ Public Class thumbs
                 .ForeColor = Color.Black
 
                 Try
-                    ToolTip1.SetToolTip(lbl, view.Item("wallpaperpath", i).Value & "\" & view.Item("wallpapername", i).Value)
+                    ToolTip1.SetToolTip(lbl, view.Item("wallpaperpath", i).Value & IO.Path.DirectorySeparatorChar & view.Item("wallpapername", i).Value)
                 Catch
                 End Try
             End With

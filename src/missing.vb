@@ -31,7 +31,7 @@ Public Class missing
             If cancelit Then
                 Exit For
             End If
-            If Not My.Computer.FileSystem.FileExists(myview.Item(mycounter).Row("wallpaperpath") & "\" & myview.Item(mycounter).Row("wallpapername")) Then
+            If Not My.Computer.FileSystem.FileExists(myview.Item(mycounter).Row("wallpaperpath") & IO.Path.DirectorySeparatorChar & myview.Item(mycounter).Row("wallpapername")) Then
                 ' missing wallpaper
                 GetSetName(myview.Item(mycounter).Row("setnumber"))
                 ' The hidden seq column is the key that Button3 uses to find the catalogue row.
