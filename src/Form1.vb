@@ -77,7 +77,7 @@ Partial Public Class Form1
     Private Declare Function SystemParametersInfo Lib "user32" Alias "SystemParametersInfoA" _
         (ByVal uAction As Integer, _
         ByVal uParam As Integer, _
-        ByRef lpvParam As String, _
+        ByVal lpvParam As String, _
         ByVal fuWinIni As Integer) _
         As Integer
 
