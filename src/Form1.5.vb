@@ -124,7 +124,7 @@ Partial Public Class Form1
         ' Remove from the last selected row down, because each removal shrinks SelectedRows;
         ' counting upward would shift the indexes and skip rows or run past the end.
         For z As Integer = DataGridView1.SelectedRows.Count - 1 To 0 Step -1
-            DataGridView1.Rows.Remove(DataGridView1.SelectedRows(z))
+            PaperdataBindingSource.Remove(DataGridView1.SelectedRows(z).DataBoundItem)
         Next
         Me.Invalidate(RcDraw)
         SaveWallPapers()
@@ -210,6 +210,12 @@ Partial Public Class Form1
         DataGridView1.Focus()
         ' The tray icon is disposed once the window is restored from it.
         notifyIcon1.Dispose()
+    End Sub
+
+    Private Sub menuItem91_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItem91.Click
+        ' The tray's Exit stops the countdown and closes the form, whose FormClosed handler saves.
+        StopTheTimer = True
+        Me.Close()
     End Sub
 
     Private Sub frequency_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles frequency.GotFocus
@@ -307,7 +313,7 @@ proceed:
             ' Rows are removed from the last index down so the indexes still to be visited do not
             ' shift under the loop.
             For z As Integer = DataGridView1.Rows.Count - 1 To 0 Step -1
-                DataGridView1.Rows.Remove(DataGridView1.Rows(z))
+                PaperdataBindingSource.RemoveAt(z)
             Next
             Me.PaperdataTableAdapter.Update(WallpaperDataSet)
         End If
@@ -341,6 +347,8 @@ proceed:
             End If
         Next
         Me.SetsTableAdapter.Update(WallpaperDataSet)
+        ' The indicator is read again: under Mono a changed current row does not refresh it.
+        RadioButton1.DataBindings(0).ReadValue()
     End Sub
 
     Private Sub ReRandomizeOrderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReRandomizeOrderToolStripMenuItem.Click
