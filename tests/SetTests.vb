@@ -1,0 +1,89 @@
+Public Class SetTests
+
+    <Fact>
+    Public Sub Job2_NewSetIsAskedForAndSaved()
+        NewInstall()
+        Dim main As Form1 = Start()
+        Answer("Holiday|OK")
+        main.NewSetToolStripMenuItem.PerformClick()
+        Assert.Equal(1L, Sql("SELECT COUNT(*) FROM sets WHERE setname = ? AND setnumber = 1", "Holiday"))
+        Assert.Equal("Holiday", main.ToolStripComboBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub NewSetRefusesLongNamesForbiddenCharactersAndNamesInUseThenAsksAgain()
+        NewInstall()
+        AddSet("Holiday", 1, True)
+        Dim main As Form1 = Start()
+        Answer(New String("x"c, 51) & "|OK", "OK", "a/b|OK", "OK", "Holiday|OK", "OK", "|OK")
+        main.NewSetToolStripMenuItem.PerformClick()
+        Assert.Contains("too long", Seen(1))
+        Assert.Contains("[ / ]", Seen(3))
+        Assert.Contains("Holiday is already in use", Seen(5))
+        Assert.Equal(7, Seen.Count)
+        Assert.Equal(1L, Count("sets"))
+    End Sub
+
+    <Fact>
+    Public Sub Job3_DeleteSetRemovesItsWallpapersThenTheSet()
+        NewInstall()
+        AddSet("Keep", 1, False)
+        AddSet("Gone", 2, True)
+        AddPaper("kept.png", 100, 1)
+        AddPaper("a.png", 100, 2)
+        AddPaper("b.png", 100, 2)
+        Dim main As Form1 = Start()
+        Answer("OK")
+        main.DeleteSetToolStripMenuItem.PerformClick()
+        Assert.Contains("Really delete all wallpapers from set: Gone?", Seen(0))
+        Assert.Equal("Keep", Sql("SELECT group_concat(setname) FROM sets"))
+        Assert.Equal("kept.png", Sql("SELECT group_concat(wallpapername) FROM paperdata"))
+    End Sub
+
+    <Fact>
+    Public Sub Job4_MakeDefaultSetMarksItAndItOpensAtStart()
+        NewInstall()
+        AddSet("First", 1, True)
+        AddSet("Second", 2, False)
+        AddPaper("a.png", 100, 1)
+        Dim main As Form1 = Start()
+        main.ToolStripComboBox1.SelectedIndex = 1
+        Assert.False(main.RadioButton1.Checked)
+        main.MakeCurrentSetToolStripMenuItem.PerformClick()
+        Assert.True(main.RadioButton1.Checked)
+        Assert.Equal("Second", Sql("SELECT group_concat(setname) FROM sets WHERE setdefault"))
+        main.ToolStripComboBox1.SelectedIndex = 0
+        main = Restart()
+        Assert.Equal("Second", main.ToolStripComboBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job5_ChangeSetListsThatSetsWallpapers()
+        NewInstall()
+        AddSet("One", 1, True)
+        AddSet("Two", 2, False)
+        AddPaper("one.png", 100, 1)
+        AddPaper("two.png", 100, 2)
+        AddPaper("three.png", 100, 2)
+        Dim main As Form1 = Start()
+        main.ToolStripComboBox1.SelectedIndex = 1
+        Pump()
+        Assert.Equal(2, main.DataGridView1.RowCount)
+        Assert.Equal("three.png", main.DataGridView1.Item("wallpapername", 0).Value)
+    End Sub
+
+    <Fact>
+    Public Sub Job14_FilterListsMatchingNamesAndRClearsIt()
+        NewInstall()
+        AddSet("One", 1, True)
+        AddPaper("sunrise.png", 100, 1)
+        AddPaper("sunset.png", 100, 1)
+        AddPaper("moon.png", 100, 1)
+        Dim main As Form1 = Start()
+        main.TextBox1.Text = "sun"
+        Assert.Equal(2, main.DataGridView1.RowCount)
+        main.Button3.PerformClick()
+        Assert.Equal(3, main.DataGridView1.RowCount)
+    End Sub
+
+End Class
