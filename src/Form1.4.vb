@@ -360,8 +360,9 @@ Partial Public Class Form1
         Dim rcScn As System.Drawing.Rectangle = New System.Drawing.Rectangle(My.Computer.Screen.Bounds.Left, My.Computer.Screen.Bounds.Top, My.Computer.Screen.Bounds.Width, My.Computer.Screen.Bounds.Height)
 
         ' An empty list shows the blank picture and clears the status text, because the row
-        ' lookups below need a current cell.
-        If DataGridView1.RowCount = 0 Then ' Check there are records
+        ' lookups below need a current cell. So does a list with no current cell, which Mono's
+        ' grid leaves when rows are added to an empty list.
+        If DataGridView1.RowCount = 0 Or DataGridView1.CurrentCell Is Nothing Then ' Check there are records
             myImage = My.Resources.blank
             e.Graphics.DrawImage(myImage, rcPreview)
             myImage.Dispose()

@@ -121,10 +121,14 @@ Partial Public Class Form1
             Next row
         End If
 
-        ' Remove from the last selected row down, because each removal shrinks SelectedRows;
-        ' counting upward would shift the indexes and skip rows or run past the end.
+        ' The selected rows' items are all taken before any is removed, because each removal
+        ' rebinds the grid, and under Mono the selection then stays on the old indexes.
+        Dim selecteditems As New ArrayList
         For z As Integer = DataGridView1.SelectedRows.Count - 1 To 0 Step -1
-            PaperdataBindingSource.Remove(DataGridView1.SelectedRows(z).DataBoundItem)
+            selecteditems.Add(DataGridView1.SelectedRows(z).DataBoundItem)
+        Next
+        For Each item As Object In selecteditems
+            PaperdataBindingSource.Remove(item)
         Next
         Me.Invalidate(RcDraw)
         SaveWallPapers()
