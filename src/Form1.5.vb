@@ -356,7 +356,8 @@ proceed:
     End Sub
 
     Private Sub ReRandomizeOrderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReRandomizeOrderToolStripMenuItem.Click
-        For Each row As DataGridViewRow In Me.DataGridView1.Rows
+        ' A copy of the rows is walked: under Mono each new value re-sorts the grid's own list.
+        For Each row As DataGridViewRow In New ArrayList(Me.DataGridView1.Rows)
             row.Cells("randomsort").Value = Math.Round(Rnd() * 999999, 0)
         Next
         SaveWallPapers()

@@ -25,7 +25,14 @@ Friend Module Program
         Directory.CreateDirectory(Folder)
         File.Copy(Path.Combine(AppContext.BaseDirectory, "wallpaper.db"), Path.Combine(Folder, "wallpaper.db"))
         AppDomain.CurrentDomain.SetData("DataDirectory", Folder)
-        WallPaper.My.MySettings.Default.Reset()
+        ' Each user setting back to its default (Mono's Reset leaves the saved values).
+        Dim settings As WallPaper.My.MySettings = WallPaper.My.MySettings.Default
+        For Each p As Configuration.SettingsProperty In settings.Properties
+            If p.Attributes.ContainsKey(GetType(Configuration.UserScopedSettingAttribute)) Then
+                settings(p.Name) = ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(CStr(p.DefaultValue))
+            End If
+        Next
+        settings.Save()
         General_Module.IsMin = False : General_Module.AllMissing = False : General_Module.MyCancelEvents = False
         Seen.Clear() : Answers.Clear()
         If Answerer Is Nothing Then
@@ -51,7 +58,7 @@ Friend Module Program
     End Function
 
     ''' <summary>Raises a control's event as Windows Forms does, through its protected On… method.</summary>
-    Public Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal args As EventArgs)
+    Public Sub Raise(ByVal target As Object, ByVal onEvent As String, ByVal args As EventArgs)
         target.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
         Pump()
     End Sub
@@ -74,6 +81,17 @@ Friend Module Program
         End Try
         Return IO.File.ReadAllText(file)
     End Function
+
+    ''' <summary>Runs the action once, in the program's own message loop, when ready says so.</summary>
+    Public Sub Once(ByVal ready As Func(Of Boolean), ByVal act As Action)
+        Dim watch As New Timer With {.Interval = 100}
+        AddHandler watch.Tick, Sub()
+                                   If Not ready() Then Exit Sub
+                                   watch.Stop()
+                                   act()
+                               End Sub
+        watch.Start()
+    End Sub
 
     Public Sub Pump()
         For i As Integer = 1 To 20

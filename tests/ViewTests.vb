@@ -1,0 +1,130 @@
+Public Class ViewTests
+
+    Private Shared Function Click(ByVal button As MouseButtons) As MouseEventArgs
+        Return New MouseEventArgs(button, 1, 5, 5, 0)
+    End Function
+
+    <Fact>
+    Public Sub Job15_PreviewFillsTheScreenInThePositionsModeAndClosesOnClickOrEsc()
+        NewInstall()
+        AddSet("Set", 1, True)
+        AddPaper("a.png", Screen.PrimaryScreen.Bounds.Width, 1)
+        AddPaper("b.png", Screen.PrimaryScreen.Bounds.Width + 200, 1)
+        Dim main As Form1 = Start()
+
+        main.PreviewToolStripMenuItem.PerformClick()
+        Dim preview As Form2 = WallPaper.My.MyProject.Forms.Form2
+        Assert.True(preview.Visible)
+        Assert.Equal(Screen.PrimaryScreen.Bounds.Size, preview.Size)
+        Assert.Equal(PictureBoxSizeMode.CenterImage, preview.PictureBox1.SizeMode)
+        Assert.Equal(Screen.PrimaryScreen.Bounds.Width, preview.PictureBox1.Image.Width)
+        Answer("OK")
+        Raise(preview.PictureBox1, "OnMouseDown", Click(MouseButtons.Right))
+        Assert.StartsWith("Image Properties", Seen(0))
+        Raise(preview, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.False(preview.Visible)
+
+        main.DataGridView1.CurrentCell = main.DataGridView1.Item("wallpapername", 1)
+        main.Refresh()
+        Raise(main, "OnMouseDown", Click(MouseButtons.Left))
+        preview = WallPaper.My.MyProject.Forms.Form2
+        Assert.Equal(PictureBoxSizeMode.Zoom, preview.PictureBox1.SizeMode)
+        Raise(preview.PictureBox1, "OnMouseDown", Click(MouseButtons.Left))
+        Assert.False(preview.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Job16_ThumbnailsPageThroughTheSetInThreeSizesAndOpenThePreview()
+        NewInstall()
+        AddSet("Set", 1, True)
+        For i As Integer = 1 To 40
+            AddPaper("p" & i.ToString("00") & ".png", 64, 1)
+        Next
+        Dim main As Form1 = Start()
+        main.ThumbnailsToolStripMenuItem.PerformClick()
+        Dim view As thumbs = WallPaper.My.MyProject.Forms.thumbs
+        Dim shown As Func(Of Integer) = Function() view.Controls.OfType(Of Label)().Count()
+        Dim medium As Integer = shown()
+        Assert.InRange(medium, 1, 39)
+        Assert.Equal("X", view.less.Text)
+        Assert.Equal((40 - medium) & " >>", view.more.Text)
+
+        view.more.PerformClick()
+        Assert.Equal("<< " & medium, view.less.Text)
+        Assert.Equal("p" & (medium + 1).ToString("00") & ".png", view.Controls.OfType(Of Label)().First().Text)
+        view.less.PerformClick()
+        Assert.Equal("X", view.less.Text)
+
+        view.SmallToolStripMenuItem.PerformClick()
+        Assert.True(shown() > medium)
+        view.LargeToolStripMenuItem.PerformClick()
+        Assert.True(shown() < medium)
+
+        Dim first As PictureBox = view.Controls.OfType(Of PictureBox)().First()
+        Raise(first, "OnMouseDown", Click(MouseButtons.Left))
+        Assert.Equal(first.AccessibleName, General_Module.Paper_Path)
+        Assert.True(WallPaper.My.MyProject.Forms.Form2.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Job17_PositioningSlidersKeepApartAndInRangeAndAreSavedOnClose()
+        NewInstall()
+        WallPaper.My.MySettings.Default.CentreValue = 40
+        WallPaper.My.MySettings.Default.StretchValue = 70
+        Dim main As Form1 = Start()
+        main.AutoPositioningSettingsToolStripMenuItem.PerformClick()
+        Dim settings As Position = WallPaper.My.MyProject.Forms.Position
+        Assert.Equal(40, settings.slider_centre.Value)
+        Assert.Equal(70, settings.slider_stretch.Value)
+
+        settings.slider_stretch.Value = 10
+        Raise(settings.slider_stretch, "OnScroll", EventArgs.Empty)
+        Assert.Equal(20, settings.slider_stretch.Value)
+        Assert.Equal(10, settings.slider_centre.Value)
+        settings.slider_stretch.Value = 95
+        Raise(settings.slider_stretch, "OnScroll", EventArgs.Empty)
+        Assert.Equal(90, settings.slider_stretch.Value)
+        settings.slider_centre.Value = 5
+        Raise(settings.slider_centre, "OnScroll", EventArgs.Empty)
+        Assert.Equal(10, settings.slider_centre.Value)
+        settings.slider_stretch.Value = 50
+        settings.slider_centre.Value = 85
+        Raise(settings.slider_centre, "OnScroll", EventArgs.Empty)
+        Assert.Equal("80%", settings.centreperc.Text)
+        Assert.Equal("90%", settings.stretchperc.Text)
+
+        settings.Button1.PerformClick()
+        Assert.Equal(50, settings.slider_centre.Value)
+        Assert.Equal(75, settings.slider_stretch.Value)
+        settings.slider_stretch.Value = 60
+        settings.Close()
+        Assert.Equal(50, WallPaper.My.MySettings.Default.CentreValue)
+        Assert.Equal(60, WallPaper.My.MySettings.Default.StretchValue)
+    End Sub
+
+    <Fact>
+    Public Sub PositionBandsFollowTheStretchAndCentreSettings()
+        NewInstall()
+        AddSet("Set", 1, True)
+        AddPaper("stretch.png", 1000, 1)
+        Dim main As Form1 = Start()
+        Dim screenWidth As Integer = Screen.PrimaryScreen.Bounds.Width
+        For Each band As KeyValuePair(Of Double, String) In New Dictionary(Of Double, String) From {
+                {1.1, "Stretch"}, {1.0, "Centre"}, {0.8, "Stretch"}, {0.6, "Centre"}, {0.4, "Tile"}}
+            General_Module.ImageWidth = screenWidth * band.Key
+            main.DoShape("")
+            Assert.Equal(band.Value, General_Module.PercFlag)
+        Next
+        WallPaper.My.MySettings.Default.StretchValue = 90
+        General_Module.ImageWidth = screenWidth * 0.8
+        main.DoShape("")
+        Assert.Equal("Centre", General_Module.PercFlag)
+
+        WallPaper.My.MySettings.Default.StretchValue = 75
+        main.Refresh()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "WallpaperStyle", "")
+        DesktopRequests(Sub() main.MakeCurrentWallpaperToolStripMenuItem.PerformClick())
+        Assert.Equal("2", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "WallpaperStyle", Nothing))
+    End Sub
+
+End Class
