@@ -408,9 +408,9 @@ problems:
     End Sub
 
     Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        ' Resize also fires while the form is hidden. Only a visible form that is being minimized
-        ' goes to the tray.
-        If Me.Visible = False Then Exit Sub
+        ' Resize also fires while the form is hidden, and under Mono when it is shown again from the
+        ' tray while still minimised. Only a visible form that is being minimized goes to the tray.
+        If Me.Visible = False Or IsMin Then Exit Sub
         If Me.WindowState = FormWindowState.Minimized Then
             FindCurrent(My.Settings("CurrentSeq"))
             SetTrayUp()

@@ -26,4 +26,46 @@ Public Class StartTests
         Assert.StartsWith(Path.Combine(Folder, "wide.png"), main.ToolStripStatusLabel1.Text)
     End Sub
 
+    <Fact>
+    Public Sub Job21_ClosingSavesTheChanges()
+        NewInstall()
+        AddSet("Set", 1, True)
+        Dim seq As Long = AddPaper("a.png", 100, 1, 5)
+        Dim main As Form1 = Start()
+        main.DataGridView1.Item("randomsort", 0).Value = 4242
+        main.Close()
+        Assert.Equal(4242L, Sql("SELECT randomsort FROM paperdata WHERE seq = ?", seq))
+    End Sub
+
+    ''' <summary>Minimises as the window manager does (README's test command runs one), and waits for it.</summary>
+    Private Shared Sub Minimise(ByVal main As Form1)
+        main.WindowState = FormWindowState.Minimized
+        Dim asked As Date = Now
+        While main.Visible AndAlso (Now - asked).TotalSeconds < 5
+            Pump()
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    <Fact>
+    Public Sub Job20_MinimisingHidesToTheTrayTheIconRestoresAndExitEndsAndSaves()
+        NewInstall()
+        AddSet("Set", 1, True)
+        Dim seq As Long = AddPaper("a.png", 100, 1, 5)
+        Dim main As Form1 = Start()
+        Minimise(main)
+        Assert.False(main.Visible)
+        Assert.True(main.notifyIcon1.Visible)
+        Raise(main.notifyIcon1, "OnClick", EventArgs.Empty)
+        Assert.True(main.Visible)
+        Assert.Equal(FormWindowState.Normal, main.WindowState)
+
+        main.DataGridView1.Item("randomsort", 0).Value = 4242
+        Minimise(main)
+        main.menuItem91.PerformClick()
+        Pump()
+        Assert.True(main.IsDisposed)
+        Assert.Equal(4242L, Sql("SELECT randomsort FROM paperdata WHERE seq = ?", seq))
+    End Sub
+
 End Class
