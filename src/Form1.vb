@@ -96,7 +96,11 @@ Partial Public Class Form1
     ''' without a restart.
     ''' </summary>
     Private Const SPIF_SENDWININICHANGE As Short = &H2
-    Public RcDraw As System.Drawing.Rectangle
+    ''' <summary>
+    ''' The part of the form repainted when the preview changes: the preview box at 418,32 and the
+    ''' space to its right and below, up to Label1, that the outline of a wide picture may reach.
+    ''' </summary>
+    Public RcDraw As System.Drawing.Rectangle = New System.Drawing.Rectangle(418, 32, 241, 188)
     Public PrevPosition As String
     Public DupCheckResult As Boolean
     Public dragndropfilecnt As Integer
