@@ -218,8 +218,10 @@ Partial Public Class Form1
 
     Private Sub menuItem91_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItem91.Click
         ' The tray's Exit stops the countdown and closes the form, whose FormClosed handler saves.
+        ' The close is posted, as Windows posts a menu's command: the icon's own click, which the
+        ' right button also raises, is handled first.
         StopTheTimer = True
-        Me.Close()
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub frequency_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles frequency.GotFocus

@@ -68,7 +68,7 @@ Public Class TimerTests
         main.AutoStartTimerOnProgramLoadToolStripMenuItem.PerformClick()
         Assert.True(WallPaper.My.MySettings.Default.AutoStart)
         Dim started As Boolean
-        Once(Function() WallPaper.My.MyProject.Forms.Form1.StopStartToolStripMenuItem.Text = "Stop timer",
+        Once(Function() WallPaper.My.MyProject.Forms.Form1.Text.EndsWith("until next change."),
              Sub()
                  started = True
                  WallPaper.My.MyProject.Forms.Form1.StopStartToolStripMenuItem.PerformClick()
