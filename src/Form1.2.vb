@@ -63,7 +63,7 @@ Partial Public Class Form1
         Dim objshell As Object
         Dim wallpaperfile As Object
 
-        ' Only the file name after the last directory separator is checked for duplicates, so the same name
+        ' Only the file name after the last separator is checked for duplicates, so the same name
         ' from another folder is rejected.
         xp = InStrRev(dropfile, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
         FileNoPath = Mid(dropfile, xp + 1)

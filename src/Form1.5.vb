@@ -138,7 +138,7 @@ Partial Public Class Form1
         If DataGridView1.RowCount = 0 Then
             Exit Sub
         End If
-        ' Builds the full path the same way rows are stored: folder, the directory separator, file name.
+        ' Builds the full path the same way rows are stored: folder, separator, file name.
         Paper_Path = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
         Props()
     End Sub
