@@ -52,6 +52,8 @@ Public Class WallpaperTests
         Assert.Contains("2 wallpapers added to manager.", Seen(0))
         Assert.Equal("a.png,b.png", Names())
         Assert.Equal(2, main.DataGridView1.RowCount)
+        main.Close()
+        Assert.Equal(2L, Count("paperdata"))
     End Sub
 
     <Fact>
