@@ -57,7 +57,7 @@ Friend Module Program
         Return Start()
     End Function
 
-    ''' <summary>Raises a control's event as Windows Forms does, through its protected On… method.</summary>
+    ''' <summary>Raises a control's or the tray icon's event as Windows Forms does, through its On… method.</summary>
     Public Sub Raise(ByVal target As Object, ByVal onEvent As String, ByVal args As EventArgs)
         target.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
         Pump()
