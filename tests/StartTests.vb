@@ -23,6 +23,7 @@ Public Class StartTests
         Assert.True(main.WallpaperFilenameToolStripMenuItem.Checked)
         Assert.True(main.DescendingToolStripMenuItem.Checked)
         Assert.Equal("Wallpaper 1 of 2 (Centre)", main.Label1.Text)
+        Assert.True(main.DataGridView1.Right < main.RcDraw.Left, "the list covers the preview box")
         Assert.StartsWith(Path.Combine(Folder, "wide.png"), main.ToolStripStatusLabel1.Text)
     End Sub
 
