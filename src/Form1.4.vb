@@ -298,15 +298,17 @@ Partial Public Class Form1
             Else
                 MsgBox(dragndropaddedcnt & " wallpapers added to manager.", MsgBoxStyle.Information, "Drag n Drop")
             End If
+            ' Under Mono the grid starts a new row of its own when rows are added to an empty list;
+            ' it is dropped here, or the next save would write it as an empty wallpaper. Nor is any
+            ' row current then: the first is made current, once that new row is gone.
+            For Each item As DataRowView In New ArrayList(PaperdataBindingSource.List)
+                If item.IsNew Then item.CancelEdit()
+            Next
+            If DataGridView1.CurrentCell Is Nothing And DataGridView1.RowCount > 0 Then DataGridView1.CurrentCell = DataGridView1.Item("wallpapername", 0)
             Try
                 ToolStripStatusLabel1.Text = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value & "   " & Format(DataGridView1.Item("filesize", DataGridView1.CurrentCell.RowIndex).Value, "#,###Kb") & "   " & DataGridView1.Item("filedate", DataGridView1.CurrentCell.RowIndex).Value
             Catch
             End Try
-            ' Under Mono the grid starts a new row of its own when rows are added to an empty list;
-            ' it is dropped here, or the next save would write it as an empty wallpaper.
-            For Each item As DataRowView In New ArrayList(PaperdataBindingSource.List)
-                If item.IsNew Then item.CancelEdit()
-            Next
         End If
     End Sub
 

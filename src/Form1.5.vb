@@ -83,6 +83,8 @@ Partial Public Class Form1
         BackPicture.Dispose()
         ' FindCurrent is called only after the database update has run.
         FindCurrent(NewSeq)
+        ' Under Mono rows added to an empty list leave no current row; the first is made current.
+        If DataGridView1.CurrentCell Is Nothing And DataGridView1.RowCount > 0 Then DataGridView1.CurrentCell = DataGridView1.Item("wallpapername", 0)
         If dragndroprejectedcnt > 0 Then
             MsgBox(CStr(dragndropaddedcnt) & " wallpapers added to manager." & vbCrLf & vbCrLf & CStr(dragndroprejectedcnt) & " duplicates not added to manager.", MsgBoxStyle.Information, "Wallpaper Add")
         Else
@@ -291,6 +293,9 @@ proceed:
         setrow("setdefault") = False
         setrow("setnumber") = newsetno + 1
         WallpaperDataSet.Tables("sets").Rows.Add(setrow)
+        ' Under Mono the list follows the sets only once they are reset: the first set's rows would
+        ' never show.
+        SetsBindingSource.ResetBindings(False)
         ' Moves the binding source onto the new row so it becomes the selected set before saving.
         finds = SetsBindingSource.Find("setname", newset)
         SetsBindingSource.Position = finds

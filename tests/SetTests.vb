@@ -8,6 +8,17 @@ Public Class SetTests
         main.NewSetToolStripMenuItem.PerformClick()
         Assert.Equal(1L, Sql("SELECT COUNT(*) FROM sets WHERE setname = ? AND setnumber = 1", "Holiday"))
         Assert.Equal("Holiday", main.ToolStripComboBox1.Text)
+
+        ' The first set of a new install lists what is added to it, the first row current.
+        Picture("small.bmp", 640, 480)
+        Picture("large.bmp", 1280, 1024)
+        WallPaper.My.MySettings.Default.LastPath = Folder
+        Answer("""small.bmp"" ""large.bmp""|Open", "OK")
+        main.AddWallpaperToolStripMenuItem.PerformClick()
+        main.Refresh()
+        Assert.Equal(2, main.DataGridView1.RowCount)
+        Assert.StartsWith("Wallpaper 1 of 2 (", main.Label1.Text)
+        Assert.StartsWith(Path.Combine(Folder, "small.bmp"), main.ToolStripStatusLabel1.Text)
     End Sub
 
     <Fact>

@@ -52,6 +52,9 @@ Public Class WallpaperTests
         Assert.Contains("2 wallpapers added to manager.", Seen(0))
         Assert.Equal("a.png,b.png", Names())
         Assert.Equal(2, main.DataGridView1.RowCount)
+        main.Refresh()
+        Assert.StartsWith("Wallpaper 1 of 2 (", main.Label1.Text)
+        Assert.StartsWith(Path.Combine(Folder, "a.png"), main.ToolStripStatusLabel1.Text)
         main.Close()
         Assert.Equal(2L, Count("paperdata"))
     End Sub
