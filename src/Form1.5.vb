@@ -164,7 +164,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub frequency_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles frequency.TextChanged
-        My.MySettings.Default("FreqVal") = CInt(frequency.Text)
+        ' An emptied box, or one holding no number, is not stored; Start refuses an empty box.
+        If IsNumeric(frequency.Text) Then My.MySettings.Default("FreqVal") = CInt(frequency.Text)
         My.MySettings.Default.Save()
         My.MySettings.Default.Reload()
     End Sub

@@ -10,6 +10,11 @@ Public Class TimerTests
         Assert.False(main.StopStartToolStripMenuItem.Enabled)
         main = Restart()
         Assert.Equal("5", main.frequency.Text)
+        ' Typed over: emptied, then a letter; neither is stored, and the program goes on.
+        main.frequency.Text = "0"
+        main.frequency.Text = ""
+        main.frequency.Text = "x"
+        Assert.Equal(0, WallPaper.My.MySettings.Default.FreqVal)
         Assert.True(main.Option2.Checked)
         Assert.False(main.Check1.Checked)
         main.Check1.Checked = True
@@ -29,11 +34,7 @@ Public Class TimerTests
         Answer("OK", "OK")
         main.frequency.Text = "0"
         main.StopStartToolStripMenuItem.PerformClick()
-        Try
-            main.frequency.Text = ""
-        Catch ex As InvalidCastException
-            ' The box's own handler cannot save an empty frequency; Start refuses it all the same.
-        End Try
+        main.frequency.Text = ""
         main.StopStartToolStripMenuItem.PerformClick()
         Assert.Equal(2, Seen.Count)
         Assert.All(Seen, Sub(s) Assert.Contains("No time frequency set, unable to start timer.", s))
