@@ -320,6 +320,12 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub SetsBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetsBindingSource.CurrentChanged
+        ' Under Mono the list keeps its current row index when it is rebound to another set's rows,
+        ' which throws for a set with fewer rows; like Windows Forms, it starts from the first row.
+        PaperdataBindingSource.Position = 0
+    End Sub
+
     Private Sub SetsBindingSource_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetsBindingSource.PositionChanged
         ' While a set is being deleted, position changes must not restore a sort order or reselect
         ' a row.

@@ -69,18 +69,32 @@ Public Class SetTests
     End Sub
 
     <Fact>
-    Public Sub Job5_ChangeSetListsThatSetsWallpapers()
+    Public Sub Job5_ChangeSetListsThatSetsWallpapersFromAnyRow()
         NewInstall()
         AddSet("One", 1, True)
         AddSet("Two", 2, False)
-        AddPaper("one.png", 100, 1)
+        For Each name As String In {"a.png", "b.png", "c.png", "d.png"}
+            AddPaper(name, 100, 1)
+        Next
         AddPaper("two.png", 100, 2)
-        AddPaper("three.png", 100, 2)
         Dim main As Form1 = Start()
+        ' From a row past the end of the smaller set.
+        main.DataGridView1.CurrentCell = main.DataGridView1.Item("wallpapername", 2)
         main.ToolStripComboBox1.SelectedIndex = 1
         Pump()
-        Assert.Equal(2, main.DataGridView1.RowCount)
-        Assert.Equal("three.png", main.DataGridView1.Item("wallpapername", 0).Value)
+        Assert.Equal(1, main.DataGridView1.RowCount)
+        Assert.Equal(0, main.DataGridView1.CurrentCell.RowIndex)
+        Assert.Equal("two.png", main.DataGridView1.Item("wallpapername", 0).Value)
+        ' And after a Remove, from the first row.
+        main.ToolStripComboBox1.SelectedIndex = 0
+        Pump()
+        main.DataGridView1.CurrentCell = main.DataGridView1.Item("wallpapername", 0)
+        Answer("Keep files")
+        main.RemoveWallpaperToolStripMenuItem.PerformClick()
+        main.DataGridView1.CurrentCell = main.DataGridView1.Item("wallpapername", 0)
+        main.ToolStripComboBox1.SelectedIndex = 1
+        Pump()
+        Assert.Equal("two.png", main.DataGridView1.Item("wallpapername", main.DataGridView1.CurrentCell.RowIndex).Value)
     End Sub
 
     <Fact>
