@@ -364,9 +364,10 @@ proceed:
     End Sub
 
     Private Sub ReRandomizeOrderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReRandomizeOrderToolStripMenuItem.Click
-        ' A copy of the rows is walked: under Mono each new value re-sorts the grid's own list.
-        For Each row As DataGridViewRow In New ArrayList(Me.DataGridView1.Rows)
-            row.Cells("randomsort").Value = Math.Round(Rnd() * 999999, 0)
+        ' The list's data rows are walked: under Mono each new value re-sorts the grid, whose own rows
+        ' are then replaced.
+        For Each item As DataRowView In New ArrayList(PaperdataBindingSource.List)
+            item.Row("randomsort") = Math.Round(Rnd() * 999999, 0)
         Next
         SaveWallPapers()
     End Sub

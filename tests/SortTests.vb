@@ -12,9 +12,9 @@ Public Class SortTests
     Public Sub Job13_EachSortDescendingReRandomizeAndTheOrderRestoredAtStart()
         NewInstall()
         AddSet("Set", 1, True)
-        AddPaper("b.png", 900, 1, 300)
-        AddPaper("c.png", 100, 1, 100)
-        AddPaper("a.png", 500, 1, 200)
+        AddPaper("b.png", 900, 1, 999999)
+        AddPaper("c.png", 100, 1, 999997)
+        AddPaper("a.png", 500, 1, 999998)
         Sql("UPDATE paperdata SET filedate = ?, filesize = ? WHERE wallpapername = 'a.png'", #1/1/2001#, 50)
         Sql("UPDATE paperdata SET filedate = ?, filesize = ? WHERE wallpapername = 'b.png'", #1/1/2003#, 90)
         Sql("UPDATE paperdata SET filedate = ?, filesize = ? WHERE wallpapername = 'c.png'", #1/1/2002#, 10)
@@ -38,8 +38,9 @@ Public Class SortTests
         Assert.Equal("randomsort", WallPaper.My.MySettings.Default.SortedColumnName)
 
         main.ReRandomizeOrderToolStripMenuItem.PerformClick()
-        Assert.Equal(0L, Sql("SELECT COUNT(*) FROM paperdata WHERE randomsort IN (100, 200, 300)"))
+        Assert.Equal(0L, Sql("SELECT COUNT(*) FROM paperdata WHERE randomsort IN (999997, 999998, 999999)"))
         Dim saved As String = Sql("SELECT group_concat(wallpapername) FROM (SELECT wallpapername FROM paperdata ORDER BY randomsort DESC)")
+        Assert.Equal(saved, Order(main))
 
         main = Restart()
         Assert.True(main.RandomToolStripMenuItem.Checked)
