@@ -431,6 +431,9 @@ L99:
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Updates any changes back to the database when application terminates
         SaveWallPapers()
+        ' Closed while the countdown runs, inside its DoEvents, Mono loses the request to end the
+        ' message loop that the closing makes; it is made again.
+        If StopStartToolStripMenuItem.Text = "Stop timer" Then Application.ExitThread()
     End Sub
     Private Sub SaveSortOrder()
 

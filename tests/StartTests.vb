@@ -67,6 +67,30 @@ Public Class StartTests
         Pump()
         Assert.True(main.IsDisposed)
         Assert.Equal(4242L, Sql("SELECT randomsort FROM paperdata WHERE seq = ?", seq))
+
+        ' The countdown started from the menu, in the program's message loop; the tray's Exit, a
+        ' message that the countdown's own DoEvents dispatches, ends that loop.
+        WallPaper.My.MyProject.Forms.Form1 = Nothing
+        main = Start()
+        main.frequency.Text = "1"
+        main.DataGridView1.Item("randomsort", 0).Value = 4343
+        Once(Function() main.notifyIcon1 IsNot Nothing AndAlso main.notifyIcon1.Visible,
+             Sub() main.BeginInvoke(New MethodInvoker(AddressOf main.menuItem91.PerformClick)))
+        main.BeginInvoke(New MethodInvoker(AddressOf main.StopStartToolStripMenuItem.PerformClick))
+        Dim context As New ApplicationContext(main)
+        ' A loop that goes on is ended after ten seconds by closing a main form of the test's own.
+        Dim asked As Date = Now
+        Dim stuck As Boolean
+        Once(Function() (Now - asked).TotalSeconds > 10,
+             Sub()
+                 stuck = True
+                 context.MainForm = New Form()
+                 context.MainForm.Show()
+                 context.MainForm.Close()
+             End Sub)
+        Application.Run(context)
+        Assert.False(stuck, "the program went on running")
+        Assert.Equal(4343L, Sql("SELECT randomsort FROM paperdata WHERE seq = ?", seq))
     End Sub
 
 End Class
