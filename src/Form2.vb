@@ -25,8 +25,10 @@ Public Class Form2
         If PercFlag = "Tile" Then PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
 
         'Last, load the image from a file or the resource named blank.
+        ' The file's picture is shown as a 32-bit copy: Mono's PictureBox does not draw a 24-bit
+        ' one of the screen's size or larger at its own size (Centre, Tile).
         If Not Paper_Path = Nothing Then
-            If Paper_Path = "useblank" Then PictureBox1.Image = My.Resources.blank Else PictureBox1.Image = Image.FromFile(Paper_Path)
+            If Paper_Path = "useblank" Then PictureBox1.Image = My.Resources.blank Else PictureBox1.Image = New Bitmap(Image.FromFile(Paper_Path))
         Else
             ' Nothing, or an empty string since VB compares them as equal, closes the preview
             ' before it is shown.

@@ -24,6 +24,21 @@ Public Class ViewTests
         Raise(preview, "OnKeyDown", New KeyEventArgs(Keys.Escape))
         Assert.False(preview.Visible)
 
+        ' A screen-sized colour photo, centred, is drawn: the screen's middle shows it.
+        Using photo As New Bitmap(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height, Imaging.PixelFormat.Format24bppRgb)
+            Graphics.FromImage(photo).Clear(Color.Red)
+            photo.Save(Path.Combine(Folder, "a.png"), Imaging.ImageFormat.Jpeg)
+        End Using
+        main.PreviewToolStripMenuItem.PerformClick()
+        preview = WallPaper.My.MyProject.Forms.Form2
+        preview.Refresh()
+        Pump()
+        Using shot As New Bitmap(1, 1)
+            Graphics.FromImage(shot).CopyFromScreen(Screen.PrimaryScreen.Bounds.Width \ 2, Screen.PrimaryScreen.Bounds.Height \ 2, 0, 0, shot.Size)
+            Assert.True(shot.GetPixel(0, 0).R > 200 AndAlso shot.GetPixel(0, 0).G < 60, "the preview is not drawn: " & shot.GetPixel(0, 0).ToString())
+        End Using
+        preview.Close()
+
         main.DataGridView1.CurrentCell = main.DataGridView1.Item("wallpapername", 1)
         main.Refresh()
         Raise(main, "OnMouseDown", Click(MouseButtons.Left))
