@@ -13,6 +13,7 @@ Partial Public Class Form1
             Dim OImage As System.Drawing.Image
             OImage = System.Drawing.Image.FromFile(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
             ImageWidth = OImage.Width
+            OImage.Dispose()
         End If
 
         Dim X As Long
@@ -210,9 +211,9 @@ Partial Public Class Form1
 
         My.Settings.Reload()
 
-        ' The next countdown starts from here, so changes keep coming until a stop is requested or
-        ' Check1 is cleared.
-        ChangeTimer()
+        ' The next countdown is posted, so that it starts once this change has returned to the
+        ' message loop; changes keep coming until a stop is requested or Check1 is cleared.
+        Me.BeginInvoke(New MethodInvoker(AddressOf ChangeTimer))
 
     End Sub
     Private Sub CheckFileValid(ByVal file As String)
@@ -254,7 +255,7 @@ L99:
                 ' with MyCancelEvents set.
                 If IsMin = True Then
                     ' IF timer is up and wallpapers can't be found, keep going throught the DB till are found
-                    If DataGridView1.CurrentCell.RowIndex + 1 = WallpaperDataSet.paperdata.Count Then
+                    If DataGridView1.CurrentCell.RowIndex + 1 = DataGridView1.RowCount Then
                         DataGridView1.CurrentCell = DataGridView1.Item("wallpapername", 0)
                     Else
                         DataGridView1.CurrentCell = DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex + 1)

@@ -45,17 +45,26 @@ Public Class TimerTests
     Public Sub Job19_TheCountdownSetsTheNextWallpaperWhenItEndsAndGoesOnUntilStopped()
         NewInstall()
         AddSet("Set", 1, True)
+        AddSet("Other", 2, False)
         Dim first As Long = AddPaper("a.png", 100, 1)
         Dim second As Long = AddPaper("b.png", 100, 1)
-        WallPaper.My.MySettings.Default.CurrentSeq = first
+        AddPaper("c.png", 100, 1)
+        AddPaper("other.png", 100, 2)
+        File.Delete(Path.Combine(Folder, "c.png"))
+        WallPaper.My.MySettings.Default.CurrentSeq = second
         Dim main As Form1 = Start()
         main.frequency.Text = "1"
         Dim countdown As String = Nothing
         Once(Function() main.notifyIcon1 IsNot Nothing AndAlso main.notifyIcon1.Text.Contains("until next change"), Sub() countdown = main.notifyIcon1.Text)
-        Once(Function() WallPaper.My.MySettings.Default.CurrentSeq = second, Sub() main.StopStartToolStripMenuItem.PerformClick())
+        Once(Function() main.notifyIcon1.Text.StartsWith("[1 of 3]"), Sub() main.StopStartToolStripMenuItem.PerformClick())
+        ' The next one, the last of its set, is missing: in the tray the change goes on to the first.
         Dim asked As String = DesktopRequests(Sub() main.StopStartToolStripMenuItem.PerformClick())
-        Assert.Equal("[1 of 2]   1 minutes until next change.", countdown)
-        Assert.Equal("SystemParametersInfoA 20 " & Path.Combine(Folder, "b.png") & " 3" & vbLf, asked)
+        Assert.Equal("[2 of 3]   1 minutes until next change.", countdown)
+        Assert.Equal("SystemParametersInfoA 20 " & Path.Combine(Folder, "a.png") & " 3" & vbLf, asked)
+        Assert.Equal(first, CLng(WallPaper.My.MySettings.Default.CurrentSeq))
+        ' The change returns before the next countdown starts, which runs until it is stopped.
+        Assert.Equal("Stop timer", main.StopStartToolStripMenuItem.Text)
+        Pump()
         Assert.Equal("WallPaper Manager - Stopped", main.Text)
         Assert.Equal("Start timer", main.StopStartToolStripMenuItem.Text)
     End Sub
