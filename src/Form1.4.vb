@@ -26,9 +26,9 @@ Partial Public Class Form1
                 MsgBox("No time frequency set, unable to start timer.", MsgBoxStyle.OkOnly, "Error")
                 Exit Sub
             End If
-            ' The text is compared as a number, so zero and negative values are refused as well as
-            ' an empty box.
-            If frequency.Text <= 0 Then
+            ' The text is compared as a number, so text that is no number, zero and negative values
+            ' are refused as well as an empty box.
+            If Not IsNumeric(frequency.Text) OrElse frequency.Text <= 0 Then
                 MsgBox("No time frequency set, unable to start timer.", MsgBoxStyle.OkOnly, "Error")
                 Exit Sub
             End If

@@ -31,12 +31,14 @@ Public Class TimerTests
         AddSet("Set", 1, True)
         AddPaper("a.png", 100, 1)
         Dim main As Form1 = Start()
-        Answer("OK", "OK")
+        Answer("OK", "OK", "OK")
         main.frequency.Text = "0"
         main.StopStartToolStripMenuItem.PerformClick()
         main.frequency.Text = ""
         main.StopStartToolStripMenuItem.PerformClick()
-        Assert.Equal(2, Seen.Count)
+        main.frequency.Text = "x"
+        main.StopStartToolStripMenuItem.PerformClick()
+        Assert.Equal(3, Seen.Count)
         Assert.All(Seen, Sub(s) Assert.Contains("No time frequency set, unable to start timer.", s))
         Assert.Equal("Start timer", main.StopStartToolStripMenuItem.Text)
     End Sub
