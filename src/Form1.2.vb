@@ -159,9 +159,10 @@ Partial Public Class Form1
         Dim ThisExt As String = LCase(Strings.Right(ThisFile, 3))
         If ThisExt = "jpg" Then
             Dim ConvertImage As New Bitmap(ThisFile)
-            ' Every JPG overwrites the same temporary BMP before it is set.
-            ConvertImage.Save("c:\windows\TempWallPaper.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
-            SetWallpaper("c:\windows\TempWallPaper.bmp")
+            ' Every JPG overwrites the same BMP in the user's temporary folder before it is set.
+            ConvertImage.Save(IO.Path.Combine(IO.Path.GetTempPath(), "TempWallPaper.bmp"), System.Drawing.Imaging.ImageFormat.Bmp)
+            ConvertImage.Dispose()
+            SetWallpaper(IO.Path.Combine(IO.Path.GetTempPath(), "TempWallPaper.bmp"))
         Else
             SetWallpaper(ThisFile)
         End If

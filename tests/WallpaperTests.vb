@@ -123,7 +123,7 @@ Public Class WallpaperTests
         Dim asked As String = DesktopRequests(Sub() main.MakeCurrentWallpaperToolStripMenuItem.PerformClick())
         Dim bmp As String = asked.Split(" "c)(2)
         Assert.Equal("SystemParametersInfoA 20 " & bmp & " 3" & vbLf, asked)
-        Assert.EndsWith(".bmp", bmp)
+        Assert.Equal(Path.Combine(Path.GetTempPath(), "TempWallPaper.bmp"), bmp)
         Using converted As New Bitmap(bmp)
             Assert.Equal(300, converted.Width)
         End Using
