@@ -19,7 +19,7 @@ Public Class Form2
 
         'This sets the size and placement of the image on the
         'screen.
-        If PercFlag = "Stretch" Then PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+        If PercFlag = "Stretch" Then PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         ' Any other PercFlag value leaves the default SizeMode in place.
         If PercFlag = "Centre" Then PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage
         If PercFlag = "Tile" Then PictureBox1.SizeMode = PictureBoxSizeMode.CenterImage

@@ -36,8 +36,9 @@ Module General_Module
     End Sub
 
     Public Sub Props()
-        ' Nothing and an empty string both end here, before the file system object is created.
-        If Paper_Path = Nothing Then Exit Sub
+        ' Nothing and an empty string both end here, before the file system object is created, and
+        ' so does "useblank", which stands for the blank picture and names no file.
+        If Paper_Path = Nothing Or Paper_Path = "useblank" Then Exit Sub
         ' Late-bound COM object; its member calls need Option Strict Off.
         Dim fs As Object = CreateObject("Scripting.FileSystemObject")
         Dim fl As Object = fs.GetFile(Paper_Path)

@@ -43,9 +43,15 @@ Public Class ViewTests
         main.Refresh()
         Raise(main, "OnMouseDown", Click(MouseButtons.Left))
         preview = WallPaper.My.MyProject.Forms.Form2
-        Assert.Equal(PictureBoxSizeMode.Zoom, preview.PictureBox1.SizeMode)
+        Assert.Equal(PictureBoxSizeMode.StretchImage, preview.PictureBox1.SizeMode)
         Raise(preview.PictureBox1, "OnMouseDown", Click(MouseButtons.Left))
         Assert.False(preview.Visible)
+
+        ' With nothing listed the blank picture is previewed, which has no properties to show.
+        main.TextBox1.Text = "none"
+        main.PreviewToolStripMenuItem.PerformClick()
+        Raise(WallPaper.My.MyProject.Forms.Form2.PictureBox1, "OnMouseDown", Click(MouseButtons.Right))
+        Assert.Equal(1, Seen.Count)
     End Sub
 
     <Fact>
