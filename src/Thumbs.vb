@@ -82,8 +82,8 @@ Public Class thumbs
         ElseIf flag = "more" Then ' set the starting wallpaper picture
             ' last displayed is ok
         ElseIf flag = "thumbsize" Then
-            ' i is the class field that the previous draw's loop left behind, not a local.
-            myrecnum = LastDisplayed - i
+            ' piccnt is the number the previous draw showed, so its page is drawn again from its start.
+            myrecnum = LastDisplayed - piccnt
             If myrecnum < 0 Then myrecnum = 0
             LastDisplayed = myrecnum
         ElseIf flag = "less" Then
@@ -129,9 +129,9 @@ Public Class thumbs
                     currtop = currtop + .Height + 25
                     currnum = 5
                 End If
-                ' A page ends when another row would not fit, and LastDisplayed is not advanced
-                ' for this image.
-                If (Me.Height - (.Height + 30)) <= currtop Then Exit For
+                ' A page ends when another row would not fit: the box made for this image is
+                ' disposed, and LastDisplayed is not advanced for it.
+                If (Me.Height - (.Height + 30)) <= currtop Then pic.Dispose() : Exit For
                 .Top = currtop : .Left = currnum
                 Try
                     .Image = Image.FromFile(view.Item("wallpaperpath", i).Value & IO.Path.DirectorySeparatorChar & view.Item("wallpapername", i).Value)
@@ -183,6 +183,7 @@ Public Class thumbs
             Try
                 myimg = Image.FromFile(sender.AccessibleName)
                 ImageWidth = myimg.Width
+                myimg.Dispose()
 
             Catch : GoTo ShowPaper
             End Try
@@ -217,7 +218,9 @@ ShowPaper:
         ' into index 1, so the loop runs once per control present at the start.
         For i As Integer = 1 To Me.Controls.Count - 1
             If TypeOf Me.Controls(1) Is PictureBox Or TypeOf Me.Controls(1) Is Label Then
-                Me.Controls.Remove(Me.Controls(1))
+                ' Disposing removes the control; a thumbnail's picture, read from its file, goes first.
+                If TypeOf Me.Controls(1) Is PictureBox Then CType(Me.Controls(1), PictureBox).Image.Dispose()
+                Me.Controls(1).Dispose()
             End If
         Next
         Application.DoEvents()

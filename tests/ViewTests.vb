@@ -70,8 +70,13 @@ Public Class ViewTests
         Assert.Equal("X", view.less.Text)
         Assert.Equal((40 - medium) & " >>", view.more.Text)
 
+        Dim firstPage As PictureBox = view.Controls.OfType(Of PictureBox)().First()
         view.more.PerformClick()
         Assert.Equal("<< " & medium, view.less.Text)
+        Assert.Equal("p" & (medium + 1).ToString("00") & ".png", view.Controls.OfType(Of Label)().First().Text)
+        Assert.True(firstPage.IsDisposed)
+        ' Drawn again at a size, the page starts where it did.
+        view.MediumToolStripMenuItem.PerformClick()
         Assert.Equal("p" & (medium + 1).ToString("00") & ".png", view.Controls.OfType(Of Label)().First().Text)
         view.less.PerformClick()
         Assert.Equal("X", view.less.Text)
