@@ -8,6 +8,8 @@ Public Class missing
         Dim SetNumber As Integer = 0
         Dim tcount As Integer = 0
         cancelit = False
+        ' Start is hidden while a scan runs, so that it cannot start another one inside it.
+        Button1.Visible = False
         Button2.Visible = True
         ProgressBar1.Visible = True
         Label1.Visible = False
@@ -20,6 +22,7 @@ Public Class missing
             ProgressBar1.Visible = False
             Label1.Visible = True
             Button2.Visible = False
+            Button1.Visible = True
             myview.Dispose()
             Exit Sub
         End If
@@ -50,7 +53,9 @@ Public Class missing
             ProgressBar1.Refresh()
 
             Dim mygraphics As Graphics = ProgressBar1.CreateGraphics
-            mygraphics.DrawString(percent.ToString & "%", New Font("Arial", CType(8.25, Single), FontStyle.Regular), Brushes.Black, New PointF(CType(ProgressBar1.Width / 2 - 10, Single), CType(ProgressBar1.Height / 2 - 7, Single)))
+            Dim myfont As New Font("Arial", CType(8.25, Single), FontStyle.Regular)
+            mygraphics.DrawString(percent.ToString & "%", myfont, Brushes.Black, New PointF(CType(ProgressBar1.Width / 2 - 10, Single), CType(ProgressBar1.Height / 2 - 7, Single)))
+            myfont.Dispose() : mygraphics.Dispose()
             ' DoEvents lets a Cancel click run and set cancelit mid-scan; without it the loop
             ' cannot be stopped.
             Application.DoEvents()
