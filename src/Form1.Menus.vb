@@ -381,10 +381,8 @@ proceed:
     End Sub
 
     Private Sub BlankWallpaperToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BlankWallpaperToolStripMenuItem.Click
-        Dim X As Long
-        ' Win32 action 20 sets the desktop wallpaper; flags 3 write the change to the user profile
-        ' and broadcast it. Choosing a blank desktop also stops the timer.
-        X = SystemParametersInfo(20, 0, "(None)", 3)
+        ' Choosing a blank desktop also stops the timer.
+        SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, "(None)", SPIF_UPDATEINIFILE Or SPIF_SENDWININICHANGE)
         StopTheTimer = True
         StopStartToolStripMenuItem.Text = "Start timer"
         Me.Text = "WallPaper Manager - Stopped"

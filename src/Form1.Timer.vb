@@ -16,7 +16,6 @@ Partial Public Class Form1
             OImage.Dispose()
         End If
 
-        Dim X As Long
         ' Worked example: a 1024-pixel image on a 1920-pixel screen gives 53.3.
         ImgPerc = ImageWidth / ScreenWidth * 100
 
@@ -64,9 +63,7 @@ Partial Public Class Form1
         End If
 
         PrevPosition = PercFlag
-        ' 20 is SPI_SETDESKWALLPAPER; 3 combines SPIF_UPDATEINIFILE and SPIF_SENDCHANGE, so the
-        ' picture persists and open windows are told of the change.
-        X = SystemParametersInfo(20, 0, SEQ, 3)
+        SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, SEQ, SPIF_UPDATEINIFILE Or SPIF_SENDWININICHANGE)
 
     End Sub
     Private Sub ChangeTimer()

@@ -12,8 +12,8 @@ Partial Public Class Form1
         Else
             ' Scales the image to the 183 x 116 preview box at 418,32. For example, 960 wide on a
             ' 1920-wide screen gives 0.5 * 183 = 91.5, which Integer conversion rounds to 92.
-            Dim Width As Integer = ((ImageWidth / My.Computer.Screen.Bounds.Width) * (118 + 65))
-            Dim Height As Integer = ((ImageHeight / My.Computer.Screen.Bounds.Height) * (72 + 44))
+            Dim Width As Integer = ((ImageWidth / My.Computer.Screen.Bounds.Width) * 183)
+            Dim Height As Integer = ((ImageHeight / My.Computer.Screen.Bounds.Height) * 116)
             Dim gr As Graphics
             Dim pen1 As Pen = New Pen(Color.FromArgb(255, 255, 0, 0), 1)
             gr = Me.CreateGraphics()
@@ -46,7 +46,7 @@ Partial Public Class Form1
             ' share the same origin. CreateGraphics output is lost on the next repaint.
             Dim pen2 As Pen = New Pen(Color.FromArgb(255, 0, 0, 0), 1)
             gr = Me.CreateGraphics()
-            gr.DrawRectangle(pen2, New Rectangle(418, 32, (118 + 65), (72 + 44)))
+            gr.DrawRectangle(pen2, New Rectangle(418, 32, 183, 116))
             pen2.Dispose()
             gr.Dispose()
         End If
