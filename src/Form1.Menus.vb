@@ -30,8 +30,8 @@ Partial Public Class Form1
         dragndropfilecnt = BackPicture.FileNames.Length
         For Each Path In BackPicture.FileNames
             Dim l As Integer
-            Dim Size1 As Object
-            Dim Result1 As Object
+            Dim wallpaperfile As Object
+            Dim objshell As Object
             l = InStrRev(Path, IO.Path.DirectorySeparatorChar, , vbTextCompare)
             FileNoPath = Mid(Path, l + 1)
             ' The duplicate test is by file name only and reports through the DupCheckResult
@@ -41,8 +41,8 @@ Partial Public Class Form1
                 dragndroprejectedcnt = dragndroprejectedcnt + 1
             Else
                 Dim iRow As DataRow
-                Result1 = CreateObject("Scripting.FileSystemObject")
-                Size1 = Result1.GetFile(Path)
+                objshell = CreateObject("Scripting.FileSystemObject")
+                wallpaperfile = objshell.GetFile(Path)
                 l = InStrRev(Path, IO.Path.DirectorySeparatorChar, , vbTextCompare)
                 My.MySettings.Default("LastPath") = Strings.Left(Path, l - 1)
                 My.MySettings.Default.Save()
@@ -52,8 +52,8 @@ Partial Public Class Form1
                 iRow = WallpaperDataSet.Tables("paperdata").NewRow
                 iRow.Item("wallpapername") = FileNoPath
                 ' Size is stored in kilobytes, for example 204800 bytes gives 200.
-                iRow.Item("filesize") = Size1.Size / 1024
-                iRow.Item("filedate") = Size1.DateLastModified
+                iRow.Item("filesize") = wallpaperfile.Size / 1024
+                iRow.Item("filedate") = wallpaperfile.DateLastModified
                 iRow.Item("wallpaperpath") = My.MySettings.Default("LastPath")
                 iRow.Item("setnumber") = mysetnumber
                 ' Random sort key from 0 to 999999; Rnd returns values in [0, 1), so 0.5 gives
@@ -64,8 +64,8 @@ Partial Public Class Form1
                 ' was rejected it still holds the value from an earlier add when passed to
                 ' FindCurrent.
                 NewSeq = SpecialSEQ
-                Result1 = Nothing
-                Size1 = Nothing
+                objshell = Nothing
+                wallpaperfile = Nothing
                 dragndropaddedcnt = dragndropaddedcnt + 1
                 ToolStripStatusLabel1.Text = "Added " & FileNoPath & " [" & dragndropaddedcnt & " of " & dragndropfilecnt & "]"
                 ' Repaints the status label during a long add. Other UI events can also run in the
@@ -188,7 +188,7 @@ Partial Public Class Form1
         My.MySettings.Default.Reload()
     End Sub
 
-    Private Sub Check1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check1.CheckedChanged
+    Private Sub Check1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check1.CheckedChanged
         ' Unchecking hides the interval controls, stops the timer and disables the start/stop
         ' item; checking does not restart the timer.
         My.MySettings.Default("AutoChange") = Check1.Checked
@@ -219,7 +219,7 @@ Partial Public Class Form1
         notifyIcon1.Dispose()
     End Sub
 
-    Private Sub menuItem91_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItem91.Click
+    Private Sub exitMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exitMenuItem.Click
         ' The tray's Exit stops the countdown and closes the form, whose FormClosed handler saves.
         ' The close is posted, as Windows posts a menu's command: the icon's own click, which the
         ' right button also raises, is handled first.
@@ -392,11 +392,11 @@ proceed:
         If DataGridView1.RowCount = 0 Then
             Exit Sub
         End If
-        ' The chosen seq is persisted before ProcessDialogFilename runs.
+        ' The chosen seq is persisted before SetCurrentWallpaper runs.
         My.MySettings.Default("CurrentSeq") = DataGridView1.Item("seq", DataGridView1.CurrentCell.RowIndex).Value
         My.MySettings.Default.Save()
         My.MySettings.Default.Reload()
-        ProcessDialogFilename()
+        SetCurrentWallpaper()
     End Sub
 
     Private Sub ToolStripComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged

@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' Width comes from the file only while the form is hidden; when shown, the ImageWidth already
     ''' held is used. Position is picked from image width as a percentage of screen width.
     ''' </summary>
-    Private Sub SetWallpaper(ByVal SEQ As String)
+    Private Sub SetWallpaper(ByVal WallpaperFile As String)
 
         If Me.Visible = False Then
             Dim OImage As System.Drawing.Image
@@ -63,7 +63,7 @@ Partial Public Class Form1
         End If
 
         PrevPosition = PercFlag
-        SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, SEQ, SPIF_UPDATEINIFILE Or SPIF_SENDWININICHANGE)
+        SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, WallpaperFile, SPIF_UPDATEINIFILE Or SPIF_SENDWININICHANGE)
 
     End Sub
     Private Sub ChangeTimer()
@@ -199,7 +199,7 @@ Partial Public Class Form1
 
         ' Lets the grid process the change of current cell before the filename is read from it.
         Application.DoEvents()
-        ProcessDialogFilename()
+        SetCurrentWallpaper()
 
 
         ' Storing seq lets the next start resume here through FindCurrent.
@@ -216,7 +216,7 @@ Partial Public Class Form1
     Private Sub CheckFileValid(ByVal file As String)
         ' Check that the file can be read - ie no rights etc
 
-        Dim foo, fo2
+        Dim wallpaperfile, objshell
 
         ' Once every picture has been found missing, every later call cancels without checking.
         If AllMissing = True Then
@@ -224,12 +224,12 @@ Partial Public Class Form1
             Exit Sub
         Else
 
-L99:
-            fo2 = CreateObject("Scripting.FileSystemObject")
+CheckAgain:
+            objshell = CreateObject("Scripting.FileSystemObject")
 
             Try
                 ' GetFile throws when the file cannot be reached, which counts as missing.
-                foo = fo2.GetFile(file)
+                wallpaperfile = objshell.GetFile(file)
                 ' The count only tracks consecutive failures; any success resets it.
                 MissingPaperCount = 0
                 MyCancelEvents = False
@@ -243,8 +243,8 @@ L99:
                     MessageBox.Show("All the Wallpapers in this set are missing!" & vbCrLf & vbCrLf & "Delete set, or restore missing wallpapers.", "No valid wallpapers...")
                     AllMissing = True
                     CancelMissingPaper = True
-                    fo2 = Nothing
-                    foo = Nothing
+                    objshell = Nothing
+                    wallpaperfile = Nothing
                     Exit Sub
                 End If
 
@@ -261,7 +261,7 @@ L99:
 
                     file = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
 
-                    GoTo L99
+                    GoTo CheckAgain
                 End If
 
                 ' Carry on normally
@@ -270,8 +270,8 @@ L99:
 
             CancelMissingPaper = True
 
-            fo2 = Nothing
-            foo = Nothing
+            objshell = Nothing
+            wallpaperfile = Nothing
 
         End If
 
@@ -280,7 +280,7 @@ L99:
 
         ' update the system tray countdown
         Dim ntext As String = ""
-        Dim myhours As Single
+        Dim timeleft As Single
         Dim Sec As Single
         Dim Perc As Single
 
@@ -288,7 +288,7 @@ L99:
             ntext = "minutes"
             ' Format rounds, but the result is stored in a Single, so trailing zeros are lost: 3.0
             ' shows as 3. Example for minutes: FreqVal 5, count 90 gives (300 - 90) / 60 = 3.5.
-            myhours = Format(((myfreq * 60) - mycnt) / 60, "#####0.0")
+            timeleft = Format(((myfreq * 60) - mycnt) / 60, "#####0.0")
             Sec = (myfreq * 60) - mycnt
             ' Perc is elapsed time in tenths, 0 to 10; count 90 of 300 gives 3, which picks pie7.
             Perc = (mycnt / (myfreq * 60)) * 10
@@ -297,7 +297,7 @@ L99:
         If myperiod = "hours" Then
             ' Hours are shown in minutes, e.g. FreqVal 2, count 600 gives 110 minutes.
             ntext = "minutes"
-            myhours = Format(((myfreq * 60 * 60) - mycnt) / 60, "#####0.0")
+            timeleft = Format(((myfreq * 60 * 60) - mycnt) / 60, "#####0.0")
             Sec = (myfreq * 60 * 60) - mycnt
             Perc = (mycnt / (myfreq * 60 * 60)) * 10
         End If
@@ -306,13 +306,13 @@ L99:
             ' Days are shown in hours, e.g. FreqVal 1, count 3600 gives (1440 - 60) / 60 = 23
             ' hours.
             ntext = "hours"
-            myhours = Format((((myfreq * 24 * 60) - (mycnt / 60)) / 60), "#####0.00")
+            timeleft = Format((((myfreq * 24 * 60) - (mycnt / 60)) / 60), "#####0.00")
             Sec = (myfreq * 24 * 60 * 60) - mycnt
             Perc = (mycnt / (myfreq * 24 * 60 * 60)) * 10
         End If
 
         Dim mymsg As String
-        mymsg = "[" & DataGridView1.CurrentCell.RowIndex + 1 & " of " & DataGridView1.RowCount & "]   " & myhours & " " & ntext & " until next change."
+        mymsg = "[" & DataGridView1.CurrentCell.RowIndex + 1 & " of " & DataGridView1.RowCount & "]   " & timeleft & " " & ntext & " until next change."
 
         Me.Text = mymsg
 
@@ -378,14 +378,14 @@ L99:
         contextMenu1 = New System.Windows.Forms.ContextMenu
 
 
-        menuItem91 = New System.Windows.Forms.MenuItem
+        exitMenuItem = New System.Windows.Forms.MenuItem
 
         ' Initialize contextMenu1
-        contextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {menuItem91})
+        contextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {exitMenuItem})
 
-        ' Initialize menuItem91
-        menuItem91.Index = 0
-        menuItem91.Text = "E&xit"
+        ' Initialize exitMenuItem
+        exitMenuItem.Index = 0
+        exitMenuItem.Text = "E&xit"
 
         notifyIcon1 = New System.Windows.Forms.NotifyIcon(components2)
 

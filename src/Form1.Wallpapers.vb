@@ -151,7 +151,7 @@ Partial Public Class Form1
 
 #Region "Checking File Valid and Setting Wallpaper"
 
-    Private Sub ProcessDialogFilename()
+    Private Sub SetCurrentWallpaper()
         CheckFileValid(DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value)
         Dim ThisFile As String = DataGridView1.Item("wallpaperpath", DataGridView1.CurrentCell.RowIndex).Value & IO.Path.DirectorySeparatorChar & DataGridView1.Item("wallpapername", DataGridView1.CurrentCell.RowIndex).Value
         ' Only the last three characters are compared, so ".jpeg" files go straight to

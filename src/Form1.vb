@@ -58,11 +58,11 @@ Partial Public Class Form1
     Friend WithEvents PreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
-    ''' contextMenu1 and menuItem91 use the older ContextMenu and MenuItem classes rather than the
+    ''' contextMenu1 and exitMenuItem use the older ContextMenu and MenuItem classes rather than the
     ''' ToolStrip types used by the other menus.
     ''' </summary>
     Private contextMenu1 As ContextMenu
-    Friend WithEvents menuItem91 As System.Windows.Forms.MenuItem
+    Friend WithEvents exitMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents notifyIcon1 As System.Windows.Forms.NotifyIcon
     ''' <summary>
     ''' This container is separate from components, so the Dispose override above does not dispose

@@ -63,7 +63,7 @@ Public Class StartTests
 
         main.DataGridView1.Item("randomsort", 0).Value = 4242
         Minimise(main)
-        main.menuItem91.PerformClick()
+        main.exitMenuItem.PerformClick()
         Pump()
         Assert.True(main.IsDisposed)
         Assert.Equal(4242L, Sql("SELECT randomsort FROM paperdata WHERE seq = ?", seq))
@@ -75,7 +75,7 @@ Public Class StartTests
         main.frequency.Text = "1"
         main.DataGridView1.Item("randomsort", 0).Value = 4343
         Once(Function() main.notifyIcon1 IsNot Nothing AndAlso main.notifyIcon1.Visible,
-             Sub() main.BeginInvoke(New MethodInvoker(AddressOf main.menuItem91.PerformClick)))
+             Sub() main.BeginInvoke(New MethodInvoker(AddressOf main.exitMenuItem.PerformClick)))
         main.BeginInvoke(New MethodInvoker(AddressOf main.StopStartToolStripMenuItem.PerformClick))
         Dim context As New ApplicationContext(main)
         ' A loop that goes on is ended after ten seconds by closing a main form of the test's own.
