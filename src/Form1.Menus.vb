@@ -13,7 +13,7 @@ Partial Public Class Form1
         If My.MySettings.Default("LastPath") = "C:\Documents and Settings" Or My.MySettings.Default("LastPath") = "" Then
             BackPicture.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyPictures
         Else
-            BackPicture.InitialDirectory = CStr(My.MySettings.Default("LastPath"))
+            BackPicture.InitialDirectory = My.MySettings.Default("LastPath")
         End If
         BackPicture.Filter = "Image Files (*.jpg,*.bmp)|*.jpg;*.bmp; |All Files (*.*)|*.*"
         BackPicture.FilterIndex = 1
@@ -86,9 +86,9 @@ Partial Public Class Form1
         ' Under Mono rows added to an empty list leave no current row; the first is made current.
         If DataGridView1.CurrentCell Is Nothing And DataGridView1.RowCount > 0 Then DataGridView1.CurrentCell = DataGridView1.Item("wallpapername", 0)
         If dragndroprejectedcnt > 0 Then
-            MsgBox(CStr(dragndropaddedcnt) & " wallpapers added to manager." & vbCrLf & vbCrLf & CStr(dragndroprejectedcnt) & " duplicates not added to manager.", MsgBoxStyle.Information, "Wallpaper Add")
+            MsgBox(dragndropaddedcnt & " wallpapers added to manager." & vbCrLf & vbCrLf & dragndroprejectedcnt & " duplicates not added to manager.", MsgBoxStyle.Information, "Wallpaper Add")
         Else
-            MsgBox(CStr(dragndropaddedcnt) & " wallpapers added to manager.", MsgBoxStyle.Information, "Wallpaper Add")
+            MsgBox(dragndropaddedcnt & " wallpapers added to manager.", MsgBoxStyle.Information, "Wallpaper Add")
         End If
         Try
             ' Wrapped because the grid may have no current cell; any failure just leaves the

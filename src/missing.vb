@@ -53,8 +53,8 @@ Public Class missing
             ProgressBar1.Refresh()
 
             Dim mygraphics As Graphics = ProgressBar1.CreateGraphics
-            Dim myfont As New Font("Arial", CType(8.25, Single), FontStyle.Regular)
-            mygraphics.DrawString(percent.ToString & "%", myfont, Brushes.Black, New PointF(CType(ProgressBar1.Width / 2 - 10, Single), CType(ProgressBar1.Height / 2 - 7, Single)))
+            Dim myfont As New Font("Arial", 8.25F, FontStyle.Regular)
+            mygraphics.DrawString(percent.ToString & "%", myfont, Brushes.Black, New PointF(ProgressBar1.Width / 2 - 10, ProgressBar1.Height / 2 - 7))
             myfont.Dispose() : mygraphics.Dispose()
             ' DoEvents lets a Cancel click run and set cancelit mid-scan; without it the loop
             ' cannot be stopped.
