@@ -1,7 +1,7 @@
 Public Class SetTests
 
     <Fact>
-    Public Sub Job2_NewSetIsAskedForAndSaved()
+    Public Sub NewSetIsAskedForAndSaved()
         NewInstall()
         Dim main As Form1 = Start()
         Answer("Holiday|OK")
@@ -36,7 +36,7 @@ Public Class SetTests
     End Sub
 
     <Fact>
-    Public Sub Job3_DeleteSetRemovesItsWallpapersThenTheSet()
+    Public Sub DeleteSetRemovesItsWallpapersThenTheSet()
         NewInstall()
         AddSet("Keep", 1, False)
         AddSet("Gone", 2, True)
@@ -52,7 +52,7 @@ Public Class SetTests
     End Sub
 
     <Fact>
-    Public Sub Job4_MakeDefaultSetMarksItAndItOpensAtStart()
+    Public Sub MakeDefaultSetMarksItAndItOpensAtStart()
         NewInstall()
         AddSet("First", 1, True)
         AddSet("Second", 2, False)
@@ -69,7 +69,7 @@ Public Class SetTests
     End Sub
 
     <Fact>
-    Public Sub Job5_ChangeSetListsThatSetsWallpapersFromAnyRow()
+    Public Sub ChangeSetListsThatSetsWallpapersFromAnyRow()
         NewInstall()
         AddSet("One", 1, True)
         AddSet("Two", 2, False)
@@ -98,7 +98,7 @@ Public Class SetTests
     End Sub
 
     <Fact>
-    Public Sub Job14_FilterListsMatchingNamesAndRClearsIt()
+    Public Sub FilterListsMatchingNamesAndRClearsIt()
         NewInstall()
         AddSet("One", 1, True)
         AddPaper("sunrise.png", 100, 1)

@@ -9,7 +9,7 @@ Public Class SortTests
     End Function
 
     <Fact>
-    Public Sub Job13_EachSortDescendingReRandomizeAndTheOrderRestoredAtStart()
+    Public Sub EachSortDescendingReRandomizeAndTheOrderRestoredAtStart()
         NewInstall()
         AddSet("Set", 1, True)
         AddPaper("b.png", 900, 1, 999999)

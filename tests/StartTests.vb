@@ -1,7 +1,7 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub Job1_StartShowsTheDefaultSetWithTheRememberedWallpaperAndSortOrder()
+    Public Sub StartShowsTheDefaultSetWithTheRememberedWallpaperAndSortOrder()
         NewInstall()
         AddSet("Other", 1, False)
         AddSet("Nature", 2, True)
@@ -28,7 +28,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Job21_ClosingSavesTheChanges()
+    Public Sub ClosingSavesTheChanges()
         NewInstall()
         AddSet("Set", 1, True)
         Dim seq As Long = AddPaper("a.png", 100, 1, 5)
@@ -49,7 +49,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Job20_MinimisingHidesToTheTrayTheIconRestoresAndExitEndsAndSaves()
+    Public Sub MinimisingHidesToTheTrayTheIconRestoresAndExitEndsAndSaves()
         NewInstall()
         AddSet("Set", 1, True)
         Dim seq As Long = AddPaper("a.png", 100, 1, 5)

@@ -1,7 +1,7 @@
 Public Class TimerTests
 
     <Fact>
-    Public Sub Job18_TimerSettingsAreSavedAndComeBackAtStart()
+    Public Sub TimerSettingsAreSavedAndComeBackAtStart()
         NewInstall()
         Dim main As Form1 = Start()
         main.frequency.Text = "5"
@@ -44,7 +44,7 @@ Public Class TimerTests
     End Sub
 
     <Fact>
-    Public Sub Job19_TheCountdownSetsTheNextWallpaperWhenItEndsAndGoesOnUntilStopped()
+    Public Sub TheCountdownSetsTheNextWallpaperWhenItEndsAndGoesOnUntilStopped()
         NewInstall()
         AddSet("Set", 1, True)
         AddSet("Other", 2, False)
@@ -72,7 +72,7 @@ Public Class TimerTests
     End Sub
 
     <Fact>
-    Public Sub Job19_AutoStartStartsTheTimerAtProgramLoad()
+    Public Sub AutoStartStartsTheTimerAtProgramLoad()
         NewInstall()
         AddSet("Set", 1, True)
         AddPaper("a.png", 100, 1)

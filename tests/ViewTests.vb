@@ -5,7 +5,7 @@ Public Class ViewTests
     End Function
 
     <Fact>
-    Public Sub Job15_PreviewFillsTheScreenInThePositionsModeAndClosesOnClickOrEsc()
+    Public Sub PreviewFillsTheScreenInThePositionsModeAndClosesOnClickOrEsc()
         NewInstall()
         AddSet("Set", 1, True)
         AddPaper("a.png", Screen.PrimaryScreen.Bounds.Width, 1)
@@ -55,7 +55,7 @@ Public Class ViewTests
     End Sub
 
     <Fact>
-    Public Sub Job16_ThumbnailsPageThroughTheSetInThreeSizesAndOpenThePreview()
+    Public Sub ThumbnailsPageThroughTheSetInThreeSizesAndOpenThePreview()
         NewInstall()
         AddSet("Set", 1, True)
         For i As Integer = 1 To 40
@@ -93,7 +93,7 @@ Public Class ViewTests
     End Sub
 
     <Fact>
-    Public Sub Job17_PositioningSlidersKeepApartAndInRangeAndAreSavedOnClose()
+    Public Sub PositioningSlidersKeepApartAndInRangeAndAreSavedOnClose()
         NewInstall()
         WallPaper.My.MySettings.Default.CentreValue = 40
         WallPaper.My.MySettings.Default.StretchValue = 70

@@ -7,7 +7,7 @@ Public Class WallpaperTests
     End Function
 
     <Fact>
-    Public Sub Job6_AddFromTheDialogSavesNewFilesAndRejectsDuplicateNames()
+    Public Sub AddFromTheDialogSavesNewFilesAndRejectsDuplicateNames()
         NewInstall()
         AddSet("Set", 1, True)
         AddPaper("old.jpg", 100, 1)
@@ -42,7 +42,7 @@ Public Class WallpaperTests
     End Function
 
     <Fact>
-    Public Sub Job7_DroppedFilesAreAdded()
+    Public Sub DroppedFilesAreAdded()
         NewInstall()
         AddSet("Set", 1, True)
         Dim main As Form1 = Start()
@@ -81,7 +81,7 @@ Public Class WallpaperTests
     End Sub
 
     <Fact>
-    Public Sub Job8_RemoveCancelsKeepsOrDeletesTheFiles()
+    Public Sub RemoveCancelsKeepsOrDeletesTheFiles()
         NewInstall()
         AddSet("Set", 1, True)
         For Each name As String In {"a.png", "b.png", "c.png", "d.png", "e.png"}
@@ -110,7 +110,7 @@ Public Class WallpaperTests
     Private Const Desktop As String = "HKEY_CURRENT_USER\Control Panel\Desktop"
 
     <Fact>
-    Public Sub Job9_MakeCurrentSetsTheDesktopWithItsPosition()
+    Public Sub MakeCurrentSetsTheDesktopWithItsPosition()
         NewInstall()
         AddSet("Set", 1, True)
         Dim narrow As Long = AddPaper("narrow.jpg", 300, 1)
@@ -139,7 +139,7 @@ Public Class WallpaperTests
     End Sub
 
     <Fact>
-    Public Sub Job10_PropertiesShowTheFilesPathDatesSizeAndDimensions()
+    Public Sub PropertiesShowTheFilesPathDatesSizeAndDimensions()
         NewInstall()
         AddSet("Set", 1, True)
         AddPaper("photo.bmp", 640, 1)
@@ -160,7 +160,7 @@ Public Class WallpaperTests
     End Sub
 
     <Fact>
-    Public Sub Job11_BlankClearsTheDesktopAndStopsTheTimer()
+    Public Sub BlankClearsTheDesktopAndStopsTheTimer()
         NewInstall()
         AddSet("Set", 1, True)
         AddPaper("a.png", 100, 1)
@@ -173,7 +173,7 @@ Public Class WallpaperTests
     End Sub
 
     <Fact>
-    Public Sub Job12_CheckListsMissingFilesAndRemovesTheSelectedOnes()
+    Public Sub CheckListsMissingFilesAndRemovesTheSelectedOnes()
         NewInstall()
         AddSet("Holiday", 1, True)
         AddPaper("here.png", 100, 1)
