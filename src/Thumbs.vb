@@ -70,12 +70,12 @@ Public Class thumbs
         DrawScreen()
     End Sub
     Private Sub DrawScreen()
-        Dim currnum, currtop, cw, ch, pos1 As Integer
+        Dim currleft, currtop, cw, ch, pos1 As Integer
         Dim First As Boolean
         Dim lbl As Label
         Dim pic As PictureBox
         If flag <> "load" Then RemControls()
-        currnum = 5 : currtop = 35 : First = True
+        currleft = 5 : currtop = 35 : First = True
         If flag = "load" Then
             LastDisplayed = 0
             Me.Show()
@@ -121,18 +121,18 @@ Public Class thumbs
                 .Width = ThumbnailWidth : .Height = ThumbnailHeight
                 ' The first thumbnail stays at left 5, and each later one moves right by its width
                 ' plus 5.
-                If First = False Then currnum = currnum + .Width + 5
+                If First = False Then currleft = currleft + .Width + 5
                 First = False
-                If Me.Width - .Width <= currnum Then
+                If Me.Width - .Width <= currleft Then
                     ' Rows step by the thumbnail height plus 25, which leaves room for the 25-high
                     ' label drawn below.
                     currtop = currtop + .Height + 25
-                    currnum = 5
+                    currleft = 5
                 End If
                 ' A page ends when another row would not fit: the box made for this image is
                 ' disposed, and LastDisplayed is not advanced for it.
                 If (Me.Height - (.Height + 30)) <= currtop Then pic.Dispose() : Exit For
-                .Top = currtop : .Left = currnum
+                .Top = currtop : .Left = currleft
                 Try
                     .Image = Image.FromFile(view.Item("wallpaperpath", i).Value & IO.Path.DirectorySeparatorChar & view.Item("wallpapername", i).Value)
                     ' AccessibleName carries the full path to Pic_MouseDown; it is left unset when
@@ -148,7 +148,7 @@ Public Class thumbs
             Me.Controls.Add(lbl)
             With lbl
                 .Top = currtop + ThumbnailHeight
-                .Left = currnum
+                .Left = currleft
                 .Text = view.Item("wallpapername", i).Value
                 .Width = ThumbnailWidth
                 .Height = 25
