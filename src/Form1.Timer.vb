@@ -394,7 +394,7 @@ CheckAgain:
         notifyIcon1.Text = "Wallpaper Manager"
         notifyIcon1.Visible = True
 
-        ' Minimise the Report Form
+        ' Hide the main form; the tray icon stands for it
         Me.Visible = False
         ' IsMin makes CheckFileValid skip past missing files and SetWallpaper read widths from
         ' disk.
