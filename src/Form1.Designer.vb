@@ -162,7 +162,6 @@ Partial Class Form1
         Me.Frame1.Controls.Add(Me.Option3)
         Me.Frame1.Controls.Add(Me.Option2)
         Me.Frame1.Controls.Add(Me.Option1)
-        Me.Frame1.Controls.Add(Me.Check1)
         Me.Frame1.ForeColor = System.Drawing.Color.Blue
         Me.Frame1.Location = New System.Drawing.Point(419, 283)
         Me.Frame1.Name = "Frame1"
@@ -227,7 +226,7 @@ Partial Class Form1
         '
         Me.Check1.AutoSize = True
         Me.Check1.ForeColor = System.Drawing.Color.Black
-        Me.Check1.Location = New System.Drawing.Point(13, 28)
+        Me.Check1.Location = New System.Drawing.Point(432, 311)
         Me.Check1.Name = "Check1"
         Me.Check1.Size = New System.Drawing.Size(181, 17)
         Me.Check1.TabIndex = 20
@@ -721,6 +720,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.Check1)
         Me.Controls.Add(Me.Frame1)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.StatusStrip1)

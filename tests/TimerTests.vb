@@ -8,6 +8,7 @@ Public Class TimerTests
         main.Option2.Checked = True
         main.Check1.Checked = False
         Assert.False(main.StopStartToolStripMenuItem.Enabled)
+        Assert.True(main.Check1.Visible)
         main = Restart()
         Assert.Equal("5", main.frequency.Text)
         ' Typed over: emptied, then a letter; neither is stored, and the program goes on.
@@ -17,7 +18,9 @@ Public Class TimerTests
         Assert.Equal(0, WallPaper.My.MySettings.Default.FreqVal)
         Assert.True(main.Option2.Checked)
         Assert.False(main.Check1.Checked)
+        Assert.True(main.Check1.Visible)
         main.Check1.Checked = True
+        Assert.True(main.StopStartToolStripMenuItem.Enabled)
         main.Option3.Checked = True
         main = Restart()
         Assert.True(main.Check1.Checked)
